@@ -1,0 +1,54 @@
+Imports Microsoft.Office.Interop
+Imports Microsoft.Office.Core
+
+Public Class test_log
+
+    Dim oApp As PowerPoint.Application
+    Dim oPres As PowerPoint.Presentation
+    Dim oSlide As PowerPoint.Slide
+
+    Private Sub test_log_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+
+        Dim itest As Integer = 0
+        ' On the first click oApp is Nothing, so reading Count throws. That failure, like any
+        ' other here, counts as zero.
+        Try
+            itest = oApp.Presentations.Count
+
+            MsgBox(itest.ToString())
+        Catch ex As Exception
+
+            itest = 0
+        End Try
+
+
+        ' A new application and presentation are created only when the count is zero.
+        If (itest = 0) Then
+
+            oApp = New PowerPoint.Application()
+
+            If Not oApp.Visible Then
+                oApp.Visible = MsoTriState.msoTrue
+            End If
+
+            oApp.WindowState = PowerPoint.PpWindowState.ppWindowMaximized
+            oPres = oApp.Presentations.Add(MsoTriState.msoTrue)
+            oSlide = oPres.Slides.Add(1, PowerPoint.PpSlideLayout.ppLayoutTitleOnly)
+
+        End If
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Requires Button1 to have run first, because oApp stays Nothing until then.
+    ''' </summary>
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        MsgBox(oApp.Presentations.Count.ToString())
+    End Sub
+End Class
