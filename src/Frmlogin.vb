@@ -10,11 +10,11 @@ Public Class Frmlogin
         Label1.UseCompatibleTextRendering = True
         Label2.UseCompatibleTextRendering = True
         Chkremember.UseCompatibleTextRendering = True
-        Btnlogin.Font = Class1.GetInstance(12, FontStyle.Bold)
-        Btncancel.Font = Class1.GetInstance(12, FontStyle.Bold)
-        Label1.Font = Class1.GetInstance(12, FontStyle.Bold)
-        Label2.Font = Class1.GetInstance(12, FontStyle.Bold)
-        Chkremember.Font = Class1.GetInstance(12, FontStyle.Bold)
+        Btnlogin.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Btncancel.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Label1.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Label2.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Chkremember.Font = CustomFont.GetInstance(12, FontStyle.Bold)
 
 
         If GetSetting("Evremex", "setting", "rem_pass1", "") = "1" Then
@@ -31,6 +31,16 @@ Public Class Frmlogin
         End If
 
     End Sub
+
+    Function CheckForInternetConnection() As Boolean
+        Try
+            Dim response As WebResponse = WebRequest.Create("http://exam-portal.example/").GetResponse()
+            response.Close()
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
     Function test(ByVal url As String) As Boolean
         Dim request As WebRequest = WebRequest.Create(url)
@@ -148,8 +158,8 @@ Public Class Frmlogin
             MessageBox.Show("نام کاربری و کلمه عبور شما معتبر نمی باشد", "نامغتبر بودن", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         Else
-            Frm_main.Txtfullname.Text = Txtfull_name.Text
-            Frm_main.Txttest_center.Text = Txtpersonnel_id.Text
+            Frm_main.Txtfullname.Text = student_full_name
+            Frm_main.Txttest_center.Text = test_center_name
             Frm_main.TxtuserToken.Text = TxtuserToken.Text
             Me.Hide()
             Frm_main.Show()
