@@ -16,7 +16,18 @@ Public Class Frm_main
         Btntest_record.Font = CustomFont.GetInstance(12, FontStyle.Bold)
     End Sub
 
+    Private Sub Btnpretest_Click(sender As Object, e As EventArgs) Handles Btnpretest.Click
+        Frmpretest_list.Show()
+    End Sub
+
+    Private Sub Btntest_record_Click(sender As Object, e As EventArgs) Handles Btntest_record.Click
+        FrmStudent_Test_Record.Txtid_student.Text = id_student
+        FrmStudent_Test_Record.Lblfull_name.Text = student_full_name
+        FrmStudent_Test_Record.Show()
+    End Sub
+
+    ''' <summary>The login window, hidden behind this one, is the main form: closing it ends the program.</summary>
     Private Sub Frm_main_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        Application.Exit()
+        Frmlogin.Close()
     End Sub
 End Class

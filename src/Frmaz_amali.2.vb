@@ -24,6 +24,9 @@ Partial Public Class Frmaz_amali
     Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace
     Dim otkInboxFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
     Dim otkMailItems As Microsoft.Office.Interop.Outlook.Items
+    Dim otkMessage As Microsoft.Office.Interop.Outlook.MailItem
+    Dim dbe As Microsoft.Office.Interop.Access.Dao.DBEngine
+    Dim db As Microsoft.Office.Interop.Access.Dao.Database
     ''' <summary>
     ''' Opens the exam application for the subject in Txtdares: 2 is Word, 3 is Excel, 4 is Access,
     ''' 5 is Outlook cleanup and 6 is PowerPoint.

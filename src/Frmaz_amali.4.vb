@@ -22,6 +22,12 @@ Partial Public Class Frmaz_amali
     Inherits System.Windows.Forms.Form
 
 
+    ' Windows API, declared only so that the calls below compile: there is no user32 or kernel32 here.
+    Private Declare Auto Function GetDiskFreeSpaceEx Lib "kernel32" (ByVal lpDirectoryName As String, ByRef lpFreeBytesAvailable As ULong, ByRef lpTotalNumberOfBytes As ULong, ByRef lpTotalNumberOfFreeBytes As ULong) As Boolean
+    Private Declare Auto Function FindWindow Lib "user32" (ByVal lpClassName As String, ByVal lpWindowName As String) As Long
+    Private Declare Function GetWindow Lib "user32" (ByVal hwnd As Long, ByVal wCmd As Long) As Long
+    Private Declare Auto Function SendMessage Lib "user32" (ByVal hwnd As Long, ByVal wMsg As Long, ByVal wParam As Long, ByVal lParam As Long) As Long
+
     Public Shared Function GetDriveSpace(ByVal folderName As String, ByRef freespace As ULong, ByRef totalspace As ULong) As Boolean
         If String.IsNullOrEmpty(folderName) Then
             Return False

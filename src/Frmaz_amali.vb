@@ -95,6 +95,22 @@ Partial Public Class Frmaz_amali
         End Select
 
     End Sub
+    ' Shell returns without waiting for taskkill to finish; /F ends every process of that image name.
+    Sub ForcewordExit()
+        Shell("TASKKILL /F /IM winword.exe", vbHide)
+    End Sub
+    Sub ForceExcelExit()
+        Shell("TASKKILL /F /IM excel.exe", vbHide)
+    End Sub
+    Sub ForcePowerpointExit()
+        Shell("TASKKILL /F /IM powerpnt.exe", vbHide)
+    End Sub
+    Sub ForceAccessExit()
+        Shell("TASKKILL /F /IM msaccess.exe", vbHide)
+    End Sub
+    Sub ForceoutlookExit()
+        Shell("TASKKILL /F /IM outlook.exe", vbHide)
+    End Sub
     Private Function ConvertJSONToDataTable(jsonString As String) As DataTable
         Dim dt As New DataTable()
 

@@ -420,6 +420,10 @@ Partial Public Class test
         ' Shell returns without waiting for taskkill to finish.
         Shell(sExec, vbHide)
     End Sub
+    ''' <summary>The number in a line of macro text: its digits, read as one number.</summary>
+    Function get_num(ByVal text As String) As Integer
+        Return Val(New String(text.Where(AddressOf Char.IsDigit).ToArray()))
+    End Function
     Private Sub test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This runs on load, so no msaccess.exe from an earlier run is still holding the database
         ' when a check starts.

@@ -13,7 +13,7 @@ Partial Public Class test
     Friend WithEvents Button53 As Button
     Friend WithEvents Button54 As Button
     Friend WithEvents Button55 As Button
-    Friend WithEvents RoundButton1 As RoundButton
+    Friend WithEvents RoundButton1 As Azmoongir.RoundButton
     Friend WithEvents Button56 As Button
     Friend WithEvents Button57 As Button
     Friend WithEvents GroupBox1 As GroupBox

@@ -3,8 +3,8 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Drives the program's forms as a person would: the steps run in order on a UI thread of their own,
-''' each from a fresh timer, so that they go on inside the modal dialogs that the program opens.
+''' Drives the program's forms as a person would: the steps run in order on the one UI thread (Mono's
+''' timers fire on the first thread that used them only), each from a fresh timer, so that they go on inside the modal dialogs that the program opens.
 ''' When the last step is done, every form still open is closed, and the dialogs on the stack end.
 ''' </summary>
 Public Class Script
@@ -47,17 +47,39 @@ Public Class Script
         Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible)
     End Function
 
+    Private Shared ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private Shared ui As Thread
+
     Public Sub Run(Optional seconds As Integer = 60)
-        Dim ui As New Thread(Sub() Pump(seconds))
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.Start()
-        ui.Join()
+        SyncLock work
+            If ui Is Nothing Then
+                ui = New Thread(Sub()
+                                    For Each job In work.GetConsumingEnumerable()
+                                        job()
+                                    Next
+                                End Sub)
+                ui.IsBackground = True
+                ui.SetApartmentState(ApartmentState.STA)
+                ui.Start()
+            End If
+        End SyncLock
+        Dim done As New ManualResetEventSlim()
+        work.Add(Sub()
+                     Pump(seconds)
+                     done.Set()
+                 End Sub)
+        done.Wait()
         If failure IsNot Nothing Then Throw New Exception("step " & next_step & ": " & failure.Message, failure)
         If next_step < steps.Count Then Throw New TimeoutException("step " & (next_step + 1) & " of " & steps.Count & " never became ready")
     End Sub
 
     Private Sub Pump(seconds As Integer)
         Dim deadline = Date.Now.AddSeconds(seconds)
+        Dim on_exception As Threading.ThreadExceptionEventHandler = Sub(sender, e)
+                                                                       If failure Is Nothing Then failure = e.Exception
+                                                                       finished = True
+                                                                   End Sub
+        AddHandler Application.ThreadException, on_exception
         StartTimer()
         Do Until finished OrElse Date.Now > deadline
             Application.DoEvents()
@@ -65,6 +87,8 @@ Public Class Script
         Loop
         finished = True
         CloseAll()
+        Application.DoEvents()
+        RemoveHandler Application.ThreadException, on_exception
     End Sub
 
     Private Sub StartTimer()
