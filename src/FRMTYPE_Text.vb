@@ -15,9 +15,10 @@ Public Class Frmtype_text
                 Frm_main.Hide()
                 Frmpretest_list.Hide()
                 Me.Hide()
-                ' ShowDialog blocks until the exam form closes, then the checks below run with
-                ' index 0 and match nothing.
-                Azmoonfrm.ShowDialog()
+                ' Not modal: the exam form disposes itself before its result shows, and Mono never
+                ' ends the modal loop of a disposed form. The checks below run with index 0 and
+                ' match nothing.
+                Azmoonfrm.Show()
             Catch ex As Exception
 
             End Try
@@ -40,7 +41,7 @@ Public Class Frmtype_text
 
             Frmpretest_list.Hide()
             Me.Dispose()
-            Frmaz_amali.ShowDialog()
+            Frmaz_amali.Show()
         End If
 
         If Cmbtype_test.SelectedIndex = 1 And Val(Txtid_skill.Text) = 7 Then

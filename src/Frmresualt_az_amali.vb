@@ -77,8 +77,10 @@ Public Class Frmresualt_az_amali
     Private Sub btnexit_Click(sender As Object, e As EventArgs) Handles btnexit.Click
         rightqu_a = 0
         falsequ_a = 0
-        MyBase.Dispose()
+        ' Closed before it is disposed: a modal form disposed first leaves the forms it disabled
+        ' disabled (Mono).
         Me.Close()
+        MyBase.Dispose()
         My.Forms.Frm_main.Show()
     End Sub
 End Class

@@ -12,6 +12,7 @@ Public Class Script
     Private next_step As Integer
     Private failure As Exception
     Private finished As Boolean
+    Private deadline As Date
 
     ''' <summary>Waits until ready is true, then acts.</summary>
     Public Function Wait(ready As Func(Of Boolean), act As Action) As Script
@@ -51,6 +52,7 @@ Public Class Script
     Private Shared ui As Thread
 
     Public Sub Run(Optional seconds As Integer = 60)
+        Service.Data()
         SyncLock work
             If ui Is Nothing Then
                 ui = New Thread(Sub()
@@ -74,7 +76,7 @@ Public Class Script
     End Sub
 
     Private Sub Pump(seconds As Integer)
-        Dim deadline = Date.Now.AddSeconds(seconds)
+        deadline = Date.Now.AddSeconds(seconds)
         Dim on_exception As Threading.ThreadExceptionEventHandler = Sub(sender, e)
                                                                        If failure Is Nothing Then failure = e.Exception
                                                                        finished = True
@@ -99,6 +101,7 @@ Public Class Script
 
     Private Sub Tick(sender As Object, e As EventArgs)
         Dim timer = CType(sender, System.Windows.Forms.Timer)
+        If Date.Now > deadline Then finished = True
         If finished Then
             timer.Dispose()
             CloseAll()
