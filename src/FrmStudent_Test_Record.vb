@@ -46,6 +46,33 @@ Public Class FrmStudent_Test_Record
             End Try
         End If
     End Function
+    ''' <summary>
+    ''' A theory test opens its review, a practical one the start of its final exam.
+    ''' </summary>
+    Private Sub DataGridView2_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView2.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim row As DataGridViewRow = DataGridView2.Rows(e.RowIndex)
+        If row.Cells(3).Value = "تئوری" Then
+            With FrmStudent_exam_history_Theoretical
+                .Txtid_test.Text = row.Cells(1).Value
+                .Txtselected_skill.Text = row.Cells(2).Value
+                .Txttype_test.Text = row.Cells(3).Value
+                .Txtdate_test.Text = row.Cells(4).Value
+                .Txtscore.Text = row.Cells(6).Value
+                .Txtfull_name.Text = Lblfull_name.Text
+                .Show()
+            End With
+        Else
+            With FrmTest_information
+                .TxtExamID.Text = row.Cells(1).Value
+                .Txtstandard.Text = row.Cells(2).Value
+                .Txtstandardid.Text = CType(row.DataBoundItem, DataRowView)("id_skill")
+                .TxtNumber_questions.Text = row.Cells(5).Value
+                .Show()
+            End With
+        End If
+    End Sub
+
     Private Sub Btnexport_excel_Click(sender As Object, e As EventArgs) Handles Btnexport_excel.Click
         If DataGridView2.Rows.Count - 1 < 0 Then
             MessageBox.Show("موردی برای خروجی گرفتن وجود ندارد", "عدم وجود رکورد", MessageBoxButtons.OK, MessageBoxIcon.Error)

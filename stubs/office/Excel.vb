@@ -12,7 +12,13 @@ Namespace Microsoft.Office.Interop.Excel
 
     <ProgId("Excel.Application")>
     Public Class Application
+        ''' <summary>Every Excel started in this process, as their windows would stand on the desktop.</summary>
+        Public Shared ReadOnly Started As New List(Of Application)
         Public Property Visible As Boolean
+
+        Public Sub New()
+            Started.Add(Me)
+        End Sub
         Public Property DisplayAlerts As Boolean = True
         Public ReadOnly Property Version As String = "16.0"
         Public ReadOnly Property Workbooks As New Workbooks
