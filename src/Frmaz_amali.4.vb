@@ -482,7 +482,7 @@ Partial Public Class Frmaz_amali
         If Val(DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(3).Value) = 0 Then
             check_ans()
         End If
-        Previous_question = True
+        Previous_question = False
         If Val(Txtquestion_number.Text) > 0 Then
             Txtquestion_number.Text = Val(Txtquestion_number.Text) - 1
             Txtmatnques.Text = DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(2).Value
@@ -505,7 +505,7 @@ Partial Public Class Frmaz_amali
 
         If Check_review.Checked = True Then
             DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(4).Value = 1
-            Dim row() As String = {Val(Txtquestion_number.Text), Val(Txtnum_question.Text), DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(1).Value}
+            Dim row() As String = {Val(Txtquestion_number.Text), Val(Txtnum_question.Text)}
             Grid_review_q.Rows.Add(row)
         Else
             DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(4).Value = 0

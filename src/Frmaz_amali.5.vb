@@ -109,6 +109,16 @@ Partial Public Class Frmaz_amali
     End Sub
 
     ''' <summary>
+    ''' The question is a Label, which takes no keys: Up and Down reach it from the form, whatever control
+    ''' has the focus, instead of moving the focus or the track bar.
+    ''' </summary>
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+        If keyData <> Keys.Up AndAlso keyData <> Keys.Down Then Return MyBase.ProcessCmdKey(msg, keyData)
+        Txtmatnques_KeyDown(Me, New KeyEventArgs(keyData))
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Slides the form in from the right edge of the working area, bottom-aligned, one pixel per
     ''' step. With a working width of 1366 and a form width of 400 it stops at x 966 after 400
     ''' moves. Me.Width must be positive or the target is never reached.

@@ -226,7 +226,7 @@ Partial Public Class Frmaz_amali
             update_pretest_count("http://exam-portal.example/Test_centers/student/update_pretest_count.php")
         End If
 
-        Txtall_question.Text = Val(TxtNum_questions.Text)
+        Txtall_question.Text = DataGridView1.RowCount
         rightqu_a = 0
         falsequ_a = 0
         Txtmatnques.Text = DataGridView1.Rows(0).Cells(2).Value

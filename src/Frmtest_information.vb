@@ -4,15 +4,19 @@ Public Class FrmTest_information
         Frmaz_amali.Txtid_test.Text = Me.TxtExamID.Text
         Frmaz_amali.TxtIdFactor.Text = Me.TxtIdFactor.Text
         Frmaz_amali.Txtmoharat.Text = "مهارت :" & Me.Txtstandard.Text
-        Frmaz_amali.Txtall_question.Text = Me.TxtNumber_questions.Text
+        Frmaz_amali.TxtNum_questions.Text = Me.TxtNumber_questions.Text
         ' The question counter always starts at 1, whatever total was copied above.
         Frmaz_amali.Txtnum_question.Text = 1
         Frmaz_amali.Txtstandard_id.Text = Me.Txtstandardid.Text
+        Frmaz_amali.Txtid_skill.Text = Me.Txtstandardid.Text
+        Frmaz_amali.Txtdares.Text = Me.Txtstandardid.Text
+        Frmaz_amali.Txttime_test.Text = "30"
+        pretest = False
         Me.Hide()
         Frm_main.Hide()
-        ' ShowDialog blocks until the test window closes. Nothing here shows this dialog or the
-        ' main form again afterwards.
-        Frmaz_amali.ShowDialog()
+        ' Not modal, as from Frmtype_text: the test window disposes itself. Nothing here shows
+        ' this dialog or the main form again afterwards.
+        Frmaz_amali.Show()
 
     End Sub
 

@@ -7,6 +7,7 @@ Namespace Microsoft.Office.Interop.PowerPoint
 
     Public Enum PpSlideLayout
         ppLayoutTitleOnly = 11
+        ppLayoutBlank = 12
     End Enum
 
     <ProgId("PowerPoint.Application")>
