@@ -8,7 +8,7 @@ Partial Public Class test
     Inherits System.Windows.Forms.Form
 
     Dim acc As Microsoft.Office.Interop.Access.Application
-    Dim dbe As Microsoft.Office.Interop.Access.Dao.DBEngine
+    Dim dbe As New Microsoft.Office.Interop.Access.Dao.DBEngine
     Dim db As Microsoft.Office.Interop.Access.Dao.Database
     Public Sub NewControls()
         acc = New Microsoft.Office.Interop.Access.Application
