@@ -24,6 +24,17 @@ Public Class FormsTests
         Assert.True(failures.Count = 0, String.Join(vbLf, failures))
     End Sub
 
+    <Fact>
+    Public Sub Closing_the_download_prompt_returns_to_the_main_window()
+        Dim back As Boolean
+        Call New Script().
+            Do(Sub() MyProject.Forms.Frmdownload.Show()).
+            OnForm(Of Frmdownload)(Sub(prompt) prompt.Close()).
+            OnForm(Of Frm_main)(Sub(main) back = main.Enabled).
+            Run(20)
+        Assert.True(back)
+    End Sub
+
     ''' <summary>What the opener of an exam form fills in before it shows it (Frmtype_text).</summary>
     Private Shared Sub Opener(form As Form)
         If TypeOf form Is Azmoonfrm Then
