@@ -36,16 +36,7 @@ Public Class PracticalTests
         Dim pretests = CInt(Service.Student("0012345678")("pretests"))
         Dim codes As New List(Of String), fonts As New List(Of Single), places As New List(Of String)
         Dim score As String = Nothing, verdict As String = Nothing, saved As String = Nothing
-        Call Service.LogIn(New Script(), "0012345678", "1234").
-            OnForm(Of Frm_main)(Sub(main) main.Btnpretest.PerformClick()).
-            OnForm(Of Frmpretest_list)(Sub(list)
-                                           list.Lstskill.SelectedIndex = 2
-                                           list.Btnselect.PerformClick()
-                                       End Sub).
-            OnForm(Of Frmtype_text)(Sub(type)
-                                        type.Cmbtype_test.SelectedIndex = 1
-                                        type.Btnstart_test.PerformClick()
-                                    End Sub).
+        Call Service.StartPretest(2, 1).
             OnForm(Of Frmaz_amali)(Sub(exam)
                                        ' A key down as the message loop hands it to the focused control.
                                        For Each key In {Keys.Up, Keys.Up, Keys.Down}

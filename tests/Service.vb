@@ -35,6 +35,20 @@ Public Module Service
                          End Sub)
     End Function
 
+    ''' <summary>Steps from the first student's login to the start of a pretest: the skill's row in the list, and theory (0) or practical (1).</summary>
+    Public Function StartPretest(skill As Integer, type As Integer) As Script
+        Return LogIn(New Script(), "0012345678", "1234").
+            OnForm(Of Frm_main)(Sub(main) main.Btnpretest.PerformClick()).
+            OnForm(Of Frmpretest_list)(Sub(list)
+                                           list.Lstskill.SelectedIndex = skill
+                                           list.Btnselect.PerformClick()
+                                       End Sub).
+            OnForm(Of Frmtype_text)(Sub(choice)
+                                        choice.Cmbtype_test.SelectedIndex = type
+                                        choice.Btnstart_test.PerformClick()
+                                    End Sub)
+    End Function
+
     Public Function Student(national_code As String) As JToken
         Return Data()("students").Where(Function(s) CStr(s("National_Code")) = national_code).First()
     End Function

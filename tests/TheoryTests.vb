@@ -6,16 +6,7 @@ Public Class TheoryTests
     Public Sub A_theory_pretest_is_scored_by_its_right_answers_and_counted()
         Dim pretests = CInt(Service.Student("0012345678")("pretests"))
         Dim score As String = Nothing, verdict As String = Nothing, saved As String = Nothing, back As Boolean
-        Call Service.LogIn(New Script(), "0012345678", "1234").
-            OnForm(Of Frm_main)(Sub(main) main.Btnpretest.PerformClick()).
-            OnForm(Of Frmpretest_list)(Sub(list)
-                                           list.Lstskill.SelectedIndex = 6
-                                           list.Btnselect.PerformClick()
-                                       End Sub).
-            OnForm(Of Frmtype_text)(Sub(type)
-                                        type.Cmbtype_test.SelectedIndex = 0
-                                        type.Btnstart_test.PerformClick()
-                                    End Sub).
+        Call Service.StartPretest(6, 0).
             OnForm(Of Azmoonfrm)(Sub(exam)
                                      Dim options = {exam.op1, exam.op2, exam.op3, exam.op4}
                                      For row As Integer = 0 To 19
