@@ -30,7 +30,7 @@ Public Module Server
         accept.Start()
     End Sub
 
-    Function ReadLine(s As Stream) As String
+    Private Function ReadLine(s As Stream) As String
         Dim b As New List(Of Byte)
         Do
             Dim c = s.ReadByte()
@@ -41,7 +41,7 @@ Public Module Server
         Return Encoding.UTF8.GetString(b.ToArray())
     End Function
 
-    Function ReadHead(s As Stream, ByRef h As Dictionary(Of String, String)) As String()
+    Private Function ReadHead(s As Stream, ByRef h As Dictionary(Of String, String)) As String()
         Dim first = ReadLine(s)
         If first Is Nothing Then Throw New IOException("no request")
         h = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -54,14 +54,14 @@ Public Module Server
         Return first.Split(" "c)
     End Function
 
-    Sub Send(s As Stream, text As String)
+    Private Sub Send(s As Stream, text As String)
         Dim b = Encoding.UTF8.GetBytes(text)
         s.Write(b, 0, b.Length)
         s.Flush()
     End Sub
 
     ' One request per connection: CONNECT opens a TLS tunnel and the request inside it is read; every answer closes.
-    Sub Serve(o As Object)
+    Private Sub Serve(o As Object)
         Dim c = CType(o, TcpClient)
         Try
             Dim s As Stream = c.GetStream()
@@ -105,23 +105,23 @@ Public Module Server
         End Try
     End Sub
 
-    Function I(f As NameValueCollection, k As String) As Integer
+    Private Function I(f As NameValueCollection, k As String) As Integer
         Return CInt(Val(f(k)))
     End Function
 
-    Function Num(s As String, ByRef v As Double) As Boolean
+    Private Function Num(s As String, ByRef v As Double) As Boolean
         Return s IsNot Nothing AndAlso Double.TryParse(s.Replace(","c, "."c), NumberStyles.Float, CultureInfo.InvariantCulture, v)
     End Function
 
-    Function Find(list As String, id As Integer) As JToken
+    Private Function Find(list As String, id As Integer) As JToken
         Return D(list).FirstOrDefault(Function(x) CInt(x("id")) = id)
     End Function
 
-    Function NextId(list As String) As Integer
+    Private Function NextId(list As String) As Integer
         Return D(list).Select(Function(x) CInt(x("id"))).DefaultIfEmpty(0).Max() + 1
     End Function
 
-    Function Pick(x As JToken, ParamArray k() As String) As JObject
+    Private Function Pick(x As JToken, ParamArray k() As String) As JObject
         Dim o As New JObject
         For Each n In k
             o(n) = x(n)
@@ -129,20 +129,20 @@ Public Module Server
         Return o
     End Function
 
-    Function Arr(items As IEnumerable(Of JObject)) As String
+    Private Function Arr(items As IEnumerable(Of JObject)) As String
         Return New JArray(items.ToArray()).ToString(Formatting.None)
     End Function
 
-    Function Draw(items As IEnumerable(Of JToken), n As Integer) As List(Of JToken)
+    Private Function Draw(items As IEnumerable(Of JToken), n As Integer) As List(Of JToken)
         Return items.OrderBy(Function(x) Rnd.Next()).Take(Math.Max(n, 0)).ToList()
     End Function
 
-    Function Student(code As String, pass As String) As JToken
+    Private Function Student(code As String, pass As String) As JToken
         Return D("students").FirstOrDefault(Function(x) CStr(x("National_Code")) = code AndAlso code <> "" AndAlso CStr(x("Password")) = pass)
     End Function
 
     ' A practical question as Frmaz_amali's grid binds it: id, Question_code, Question, Correct_answer, Wrong_answer, See_question.
-    Function Prac(x As JToken, seen As Integer) As JObject
+    Private Function Prac(x As JToken, seen As Integer) As JObject
         Dim o = Pick(x, "id", "Question_code", "Question")
         o("Correct_answer") = 0
         o("Wrong_answer") = 0
@@ -150,11 +150,11 @@ Public Module Server
         Return o
     End Function
 
-    Function PracOf(skill As Integer, level As Integer) As IEnumerable(Of JToken)
+    Private Function PracOf(skill As Integer, level As Integer) As IEnumerable(Of JToken)
         Return D("practical").Where(Function(x) CInt(x("id_skill")) = skill AndAlso (level = 0 OrElse CInt(x("level")) = level))
     End Function
 
-    Function Answer(u As Uri, f As NameValueCollection) As String
+    Private Function Answer(u As Uri, f As NameValueCollection) As String
         Dim p = u.AbsolutePath.Trim("/"c).ToLowerInvariant()
         ' The activation server's place: a licence server, so its stand-in always refuses.
         If u.Host = "activation.example" OrElse p.StartsWith("test/") Then Return "0"
