@@ -99,6 +99,7 @@ Partial Class FrmStudent_Test_Record
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DataGridView2.RowHeadersDefaultCellStyle = DataGridViewCellStyle5
+        Me.DataGridView2.RowTemplate.Height = 40
         Me.DataGridView2.Size = New System.Drawing.Size(1332, 514)
         Me.DataGridView2.TabIndex = 0
         '

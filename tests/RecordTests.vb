@@ -15,7 +15,7 @@ Public Class RecordTests
     Public Sub The_record_lists_numbers_and_colours_and_a_theory_row_opens_its_review_and_export()
         Dim numbers As New List(Of Object), colours As New List(Of Color), statuses As New List(Of String)
         Dim counts As String = Nothing, green As Integer, export_title As String = Nothing, review_sheet As String = Nothing
-        Dim record_sheet As Excel.Worksheet = Nothing, final_exam As String = Nothing
+        Dim record_sheet As Excel.Worksheet = Nothing, final_exam As String = Nothing, too_short As New List(Of String)
         Call Service.LogIn(New Script(), "0012345678", "1234").
             OnForm(Of Frm_main)(Sub(main) main.Btntest_record.PerformClick()).
             OnForm(Of FrmStudent_Test_Record)(Sub(record)
@@ -23,6 +23,8 @@ Public Class RecordTests
                                                       numbers.Add(row.Cells(0).Value)
                                                       colours.Add(row.DefaultCellStyle.BackColor)
                                                       statuses.Add(CStr(row.Cells(7).Value))
+                                                      ' Mono draws a cell's text only where its line fits in the row less the bottom border and 3 pixels of margin
+                                                      If row.Height - 4 < row.Cells(2).InheritedStyle.Font.Height Then too_short.Add(row.Height & "<" & row.Cells(2).InheritedStyle.Font.Height)
                                                   Next
                                                   record.Btnexport_excel.PerformClick()
                                                   record_sheet = Exported()
@@ -44,6 +46,7 @@ Public Class RecordTests
         Assert.Equal(New Object() {1, 2, 3}, numbers.ToArray())
         Assert.Equal({Color.LightGreen, Color.LightGreen, Color.Red}, colours.ToArray())
         Assert.Equal("رد شده اید", statuses(2))
+        Assert.Empty(too_short)
         Assert.Equal("علی رضایی", record_sheet.Name)
         Assert.True(record_sheet.DisplayRightToLeft)
         Assert.Equal("مهارت", CStr(record_sheet.Cells(1, 3).Value))
