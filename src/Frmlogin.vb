@@ -19,7 +19,12 @@ Public Class Frmlogin
 
         If GetSetting("Evremex", "setting", "rem_pass1", "") = "1" Then
             Txtusername.Text = GetSetting("Evremex", "setting", "username1", "")
-            Txtpassword.Text = GetSetting("Evremex", "setting", "password1", "")
+            ' The password is kept encrypted for this Windows user (DPAPI); one kept in plain text
+            ' by an earlier version is not read back, and is asked for again.
+            Try
+                Txtpassword.Text = Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(GetSetting("Evremex", "setting", "password1", "")), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+            Catch ex As Exception
+            End Try
 
             Chkremember.Checked = True
         Else
@@ -100,6 +105,7 @@ Public Class Frmlogin
             result = loginStatus
         Catch ex As Exception
             MsgBox("کاربر گرامی متاسفانه خطایی رخ داده مجدد تلاش نمایید" & vbNewLine & ex.Message)
+            result = -1
         End Try
         Return result
     End Function
@@ -147,17 +153,17 @@ Public Class Frmlogin
         If Chkremember.Checked Then
             SaveSetting("Evremex", "setting", "rem_pass1", CStr(1))
             SaveSetting("Evremex", "setting", "username1", Txtusername.Text)
-            SaveSetting("Evremex", "setting", "password1", Txtpassword.Text)
+            SaveSetting("Evremex", "setting", "password1", Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(Encoding.UTF8.GetBytes(Txtpassword.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
         Else
             SaveSetting("Evremex", "setting", "rem_pass1", "0")
         End If
 
-        Dim result As Integer = Login("http://exam-portal.example/Test_centers/login.php", Txtusername.Text, Txtpassword.Text)
+        Dim result As Integer = Login("https://exam-portal.example/Test_centers/login.php", Txtusername.Text, Txtpassword.Text)
 
         If result = 0 Then
             MessageBox.Show("نام کاربری و کلمه عبور شما معتبر نمی باشد", "نامغتبر بودن", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-        Else
+        ElseIf result <> -1 Then
             Frm_main.Txtfullname.Text = student_full_name
             Frm_main.Txttest_center.Text = test_center_name
             Frm_main.TxtuserToken.Text = TxtuserToken.Text

@@ -33,6 +33,7 @@ Public Class LoginTests
         Assert.Equal("آموزشگاه فناوران", centre)
         Assert.Equal(CInt(student("id")), id_student)
         Assert.Equal("0012345678/1234", remembered)
+        Assert.DoesNotContain("1234", GetSetting("Evremex", "setting", "password1", ""))
     End Sub
 
     <Fact>
