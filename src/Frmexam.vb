@@ -65,6 +65,8 @@ Public Class Frmexam
 
                 Try
                     Dim idx As Integer = ColumnsData.IndexOf(":")
+                    ' A piece with no colon is the rest of a value that held a comma: no column.
+                    If idx < 0 Then Continue For
                     Dim ColumnsName_Str As String = ColumnsData.Substring(0, idx - 1)
                     Dim ColumnsValue_Str As String = ColumnsData.Substring(idx + 1)
 
@@ -87,13 +89,20 @@ Public Class Frmexam
         For Each jSA As String In jsonStringArray
             Dim jsonStringData = jSA.Replace("{", "").Replace("}", "").Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
             Dim nr As DataRow = dt.NewRow()
+            Dim last_column As String = Nothing
 
             For Each ColumnsData As String In jsonStringData
                 Try
                     Dim idx As Integer = ColumnsData.IndexOf(":")
+                    ' A piece with no colon goes on the value before it, with the comma the split took.
+                    If idx < 0 Then
+                        nr(last_column) = nr(last_column) & "," & ColumnsData.Replace("""", "")
+                        Continue For
+                    End If
                     Dim ColumnsName_Str As String = ColumnsData.Substring(0, idx - 1).Replace("""", "")
                     Dim ColumnsValue_Str As String = ColumnsData.Substring(idx + 1).Replace("""", "")
                     nr(ColumnsName_Str) = ColumnsValue_Str
+                    last_column = ColumnsName_Str
 
                 Catch ex As Exception
                 End Try

@@ -117,6 +117,8 @@ Public Class ScreensTests
     <Fact>
     Public Sub Frmexam_lists_the_questions_of_its_standard_from_the_port_3002_service()
         Dim icdl = Service.Data()("icdl")
+        ' A comma in the first question's text.
+        icdl(0)("question") = "رایانه را روشن, و خاموش کنید."
         Dim rows As New Dictionary(Of String, List(Of String))
         Call New Script().
             Do(Sub()
