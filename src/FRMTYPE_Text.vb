@@ -20,7 +20,8 @@ Public Class Frmtype_text
                 ' match nothing.
                 Azmoonfrm.Show()
             Catch ex As Exception
-
+                MessageBox.Show("کاربر گرامی مشکلی به وجود آمده لطفاً با پشتیبان تماس بگیرید", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Frm_main.Show()
             End Try
 
         End If

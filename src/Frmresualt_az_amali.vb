@@ -29,18 +29,20 @@ Public Class Frmresualt_az_amali
     End Sub
     Function Record_test_result(url As String, id_test As Integer, Score As String, status As String) As Object
         Try
-            Dim client As New System.Net.WebClient()
-            client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-            Dim postString As String = String.Format("id_test={0}&Score={1}&status={2}", System.Web.HttpUtility.UrlEncode(CStr(id_test)), System.Web.HttpUtility.UrlEncode(Score), System.Web.HttpUtility.UrlEncode(status))
+            Using client As New System.Net.WebClient()
+                client.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
+                Dim postString As String = String.Format("id_test={0}&Score={1}&status={2}", System.Web.HttpUtility.UrlEncode(CStr(id_test)), System.Web.HttpUtility.UrlEncode(Score), System.Web.HttpUtility.UrlEncode(status))
 
-            Dim postData() As Byte = client.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(postString))
-            Dim response As String = System.Text.Encoding.ASCII.GetString(postData)
-            If response.Contains("1") Then
-                Lblmessage.Text = "نمره با موفقیت ثبت گردید"
-            Else
-                Lblmessage.Text = "خطا در ثبت نمره"
-            End If
+                Dim postData() As Byte = client.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(postString))
+                Dim response As String = System.Text.Encoding.ASCII.GetString(postData)
+                If response.Trim() = "1" Then
+                    Lblmessage.Text = "نمره با موفقیت ثبت گردید"
+                Else
+                    Lblmessage.Text = "خطا در ثبت نمره"
+                End If
+            End Using
         Catch ex As Exception
+            Lblmessage.Text = "خطا در ثبت نمره"
         End Try
 
     End Function
@@ -53,7 +55,7 @@ Public Class Frmresualt_az_amali
         Request.Headers.Add("authorization:" + userToken & "")
 
         Dim Data As String
-        Data = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & score & "&ExamStartToken=" & ExamStartToken & ""
+        Data = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & Uri.EscapeDataString(score) & "&ExamStartToken=" & Uri.EscapeDataString(ExamStartToken) & ""
 
         Dim bytedata() As Byte = System.Text.Encoding.UTF8.GetBytes(Data)
         Request.ContentType = "application/x-www-form-urlencoded"

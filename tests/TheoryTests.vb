@@ -50,9 +50,23 @@ Public Class TheoryTests
                           MyProject.Forms.Frmresualt_az_amali.Close()
                       End Sub)
         Next
+        ' With the exam service out of reach, the result says the score was not saved.
+        Dim saving As String = Nothing
+        script.Do(Sub()
+                      Dim proxy = Net.WebRequest.DefaultWebProxy
+                      Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:9")
+                      Try
+                          MyProject.Forms.Frmresualt_az_amali.Show()
+                          saving = MyProject.Forms.Frmresualt_az_amali.Lblmessage.Text
+                          MyProject.Forms.Frmresualt_az_amali.Close()
+                      Finally
+                          Net.WebRequest.DefaultWebProxy = proxy
+                      End Try
+                  End Sub)
         script.Run(30)
         Assert.StartsWith("تبریک ! شما در آزمون قبول شدید", verdicts(0))
         Assert.StartsWith("متاسفم ! شما در آزمون رد شدید", verdicts(1))
+        Assert.Equal("خطا در ثبت نمره", saving)
     End Sub
 
     <Fact>
