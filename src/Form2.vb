@@ -8,7 +8,7 @@ Public Class Form2
         Dim DsExcel As DataSet
         ' Reads Sheet2 of this fixed workbook. The uploads below take values by column position,
         ' so the sheet's column order must match them.
-        CN = New OleDb.OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0;Data Source='c:\q\Book1.xlsx';Extended Properties=Excel 8.0;")
+        CN = New OleDb.OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0;Data Source='c:\q\Book1.xlsx';Extended Properties='Excel 12.0 Xml';")
         DbAdapter1 = New OleDb.OleDbDataAdapter("select * from [Sheet2$]", CN)
         DbAdapter1.TableMappings.Add("Table", "Net-informations.com")
         DsExcel = New DataSet
@@ -42,6 +42,7 @@ Public Class Form2
             Dim responseArray() As Byte = MyWebClient.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(postData))
 
             Dim response As String = System.Text.Encoding.ASCII.GetString(responseArray)
+            MyWebClient.Dispose()
 
         Next
     End Function
@@ -82,9 +83,11 @@ Public Class Form2
             Dim responseArray() As Byte = MyWebClient.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(postData))
 
             Dim response As String = System.Text.Encoding.ASCII.GetString(responseArray)
+            MyWebClient.Dispose()
 
             ' This takes effect only once reached, so an error on the first row still stops the
-            ' loop.
+            ' loop; a later row that fails is named with its error, and the rest go on.
+            If Err.Number <> 0 Then MsgBox(i & ": " & Err.Description)
             On Error Resume Next
         Next
     End Function

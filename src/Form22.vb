@@ -6,7 +6,7 @@ Imports Microsoft.Office.Interop
 ''' </summary>
 Public Class Form22
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim dbConnection As New OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0;Data Source='c:\q\Book1.xlsx';Extended Properties=Excel 8.0;")
+        Dim dbConnection As New OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0;Data Source='c:\q\Book1.xlsx';Extended Properties='Excel 12.0 Xml';")
         ' Excel sheets are queried as tables whose bracketed name ends with a dollar sign.
         Dim dbComand As New OleDbDataAdapter("select * from [Sheet2$]", dbConnection)
         dbComand.TableMappings.Add("Table", "Net-informations.com")
@@ -69,6 +69,8 @@ Public Class Form22
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(3).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(4).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(5).Value.ToString))
             Dim data As Byte() = wifi.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
             Dim responseString As String = System.Text.Encoding.ASCII.GetString(data)
+            ' From the second row on, a row that fails is named with its error, and the rest go on.
+            If Err.Number <> 0 Then MsgBox(rowIdx & ": " & Err.Description)
             On Error Resume Next
         Next
     End Function
@@ -81,9 +83,12 @@ Public Class Form22
         Dim oAccess As Microsoft.Office.Interop.Access.Application = Nothing
         oAccess = New Microsoft.Office.Interop.Access.Application()
         ' Button4 must create this file before Button5 can add the table to it.
-        oAccess.NewCurrentDatabase("c:\access\test.accdb", _
-        Microsoft.Office.Interop.Access.AcNewDatabaseFormat.acNewDatabaseFormatAccess2007)
-        oAccess.Quit()
+        Try
+            oAccess.NewCurrentDatabase("c:\access\test.accdb", _
+            Microsoft.Office.Interop.Access.AcNewDatabaseFormat.acNewDatabaseFormatAccess2007)
+        Finally
+            oAccess.Quit()
+        End Try
         ' Releasing the COM reference lets the Access process exit after Quit.
         System.Runtime.InteropServices.Marshal.ReleaseComObject(oAccess)
         oAccess = Nothing
