@@ -42,7 +42,7 @@ Public Class FrmStudent_Test_Record
                     End If
                 Next
             Catch ex As Exception
-
+                MessageBox.Show("کاربر گرامی متاسفانه خطایی رخ داده لطفاً مجدد امتحان نمایید", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Function

@@ -45,8 +45,8 @@ Public Class FrmStudent_exam_history_Theoretical
                 ' DataPropertyName, so the JSON keys must be Question, op1 to op4, correct_ans and
                 ' User_Ans.
                 DataGridView1.AutoGenerateColumns = False
-                ' A parse or binding error is caught by the inner Try and leaves the grid empty
-                ' with no message; only request errors reach the outer message box.
+                ' A parse or binding error is caught by the inner Try, which shows the same message
+                ' as a request error.
                 DataGridView1.DataSource = JsonConvert.DeserializeObject(Of DataTable)(responseFromServer)
                 Dim i As Integer
 
@@ -71,6 +71,7 @@ Public Class FrmStudent_exam_history_Theoretical
 
                 Next
             Catch ex As Exception
+                MessageBox.Show("کاربر گرامی متاسفانه خطایی رخ داده لطفاً مجدد امتحان نمایید", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
 
         Catch ex As Exception
@@ -137,7 +138,7 @@ Public Class FrmStudent_exam_history_Theoretical
 
                     'Check name of sheet
                     If Len(skills & type_test) > 31 Then
-                        objSheets.Name = skills
+                        objSheets.Name = Microsoft.VisualBasic.Left(skills, 31)
                     Else
                         objSheets.Name = skills & type_test
                     End If
@@ -187,6 +188,7 @@ Public Class FrmStudent_exam_history_Theoretical
 
                 Catch Error_Renamed As System.Exception
                     MessageBox.Show("متاسفانه خطایی رخ داده" + Error_Renamed.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    objApp_Excel.Quit()
                 Finally
                     'Restoring the cursor and releasing the objects
                     Cursor.Current = Cursors.Default

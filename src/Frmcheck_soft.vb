@@ -52,7 +52,7 @@ Public Class Frmcheck_soft
 
     End Sub
 
-    Private Sub Frmcheck_soft_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frmcheck_soft_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
         Me.Close()
     End Sub

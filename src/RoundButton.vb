@@ -7,12 +7,13 @@ Public Class RoundButton
 
     Protected Overrides Sub OnPaint(ByVal e As _
         System.Windows.Forms.PaintEventArgs)
-        Dim path As New System.Drawing.Drawing2D. _
+        Using path As New System.Drawing.Drawing2D. _
         GraphicsPath()
-        path.AddEllipse(10, 1, ClientSize.Width,
-        ClientSize.Height)
-        ' Region limits both painting and mouse hits to the ellipse.
-        Region = New System.Drawing.Region(path)
+            path.AddEllipse(0, 0, ClientSize.Width,
+            ClientSize.Height)
+            ' Region limits both painting and mouse hits to the ellipse.
+            Region = New System.Drawing.Region(path)
+        End Using
         MyBase.OnPaint(e)
     End Sub
 End Class

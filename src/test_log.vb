@@ -46,9 +46,9 @@ Public Class test_log
     End Sub
 
     ''' <summary>
-    ''' Requires Button1 to have run first, because oApp stays Nothing until then.
+    ''' Before Button1 has run there is no application, so no presentation: the count is 0.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        MsgBox(oApp.Presentations.Count.ToString())
+        MsgBox(If(oApp Is Nothing, 0, oApp.Presentations.Count).ToString())
     End Sub
 End Class

@@ -369,6 +369,10 @@ Public Class ScreensTests
             Do(Sub()
                    f = New test_log
                    f.Show()
+                   f.Button2.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf shown.Add).
+            Do(Sub()
                    f.Button1.PerformClick()
                    f.Button2.PerformClick()
                End Sub).
@@ -377,7 +381,7 @@ Public Class ScreensTests
             Answer(DialogResult.OK, AddressOf shown.Add).
             Run()
         Dim app As PowerPoint.Application = Field(f, "oApp")
-        Assert.Equal({"1", "1"}, shown)
+        Assert.Equal({"0", "1", "1"}, shown)
         Assert.Equal(Microsoft.Office.Core.MsoTriState.msoTrue, app.Visible)
         Assert.Equal(PowerPoint.PpWindowState.ppWindowMaximized, app.WindowState)
         Assert.Equal(PowerPoint.PpSlideLayout.ppLayoutTitleOnly, app.Presentations(1).Slides(1).Layout)
