@@ -16,8 +16,6 @@ Partial Public Class test
         Dim problem2 As Boolean = False
         Dim problem3 As Boolean = False
 
-        ' The ok/no message is shown inside this loop, so one message appears for each form in the
-        ' project, including forms not named Form1.
         For Each frm1 In acc.CurrentProject.AllForms
 
             If frm1.Name = "Form1" Then
@@ -67,14 +65,14 @@ Partial Public Class test
 
             End If
 
-            If problem1 = True And problem2 = True And problem3 = True Then
-                MsgBox("ok")
-
-            Else
-                MsgBox("no")
-            End If
-
         Next
+
+        If problem1 = True And problem2 = True And problem3 = True Then
+            MsgBox("ok")
+
+        Else
+            MsgBox("no")
+        End If
 
     End Sub
 #End Region
@@ -139,6 +137,7 @@ Partial Public Class test
 
 
                 Sl = rs.Fields(id).Type
+                rs.Close()
 
                 MsgBox(Sl)
                 If Sl = 4 Then
@@ -149,6 +148,7 @@ Partial Public Class test
                     Sql = "SELECT [" & Invoice_number.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Invoice_number).Type
+                    rs.Close()
                     MsgBox(Sl)
                     If Sl = 4 Then
                         Invoice_number_num = True
@@ -159,6 +159,7 @@ Partial Public Class test
                     Sql = "SELECT [" & Customer.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Customer).Type
+                    rs.Close()
                     MsgBox(Sl)
                     If Sl = 10 Then
                         Customer_num = True
@@ -169,6 +170,7 @@ Partial Public Class test
                     Sql = "SELECT [" & Sum_invoices.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Sum_invoices).Type
+                    rs.Close()
                     MsgBox(Sl)
                     If Sl = 5 Then
                         Sum_invoices_num = True
@@ -187,7 +189,8 @@ Partial Public Class test
             falsequ_a = falsequ_a + 1
         End If
 
-        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tbl_order", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+        db.Close()
     End Sub
 #End Region
 
@@ -245,7 +248,8 @@ Partial Public Class test
 
         For Each report18 In acc.CurrentProject.AllReports
 
-            ' Exit For below stops after the first report, so only one report is ever opened here.
+            ' Exit For below stops at Report1, so only Report1 is opened here.
+            If report18.Name <> "Report1" Then Continue For
             acc.DoCmd.OpenReport(report18.Name, Microsoft.Office.Interop.Access.AcView.acViewDesign)
             MsgBox(acc.Reports("Report1").Controls(4).BackColor)
 
@@ -348,9 +352,8 @@ Partial Public Class test
     Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
 
         Dim Con_str As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=c:\access\test.accdb"
-        ' db must already be open here; this runs before the Try, so an exception here is not
-        ' counted as a fault.
-        db.Close()
+        ' An open shared db is closed first; Button27 and SizeX leave it Nothing.
+        If db IsNot Nothing Then db.Close()
         db = Nothing
         dbe = Nothing
 
@@ -358,16 +361,14 @@ Partial Public Class test
         ' A new engine and connection are opened so the TableDefs read below come from the file as
         ' it is stored now.
         db = dbe.OpenDatabase(("c:\access\test.accdb"))
-        db.Recordsets.Refresh()
-        db.TableDefs("Tblstudent").Properties.Refresh()
-        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
-
-        acc.DoCmd.OpenTable("Tblstudent", Microsoft.Office.Interop.Access.AcView.acViewDesign, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
-        TextBox4.Text = db.TableDefs("Tblstudent").Fields("FirstName").Size
-        TextBox5.Text = db.TableDefs("Tblstudent").Fields("LastName").Size
-
-
         Try
+            db.Recordsets.Refresh()
+            db.TableDefs("Tblstudent").Properties.Refresh()
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+
+            acc.DoCmd.OpenTable("Tblstudent", Microsoft.Office.Interop.Access.AcView.acViewDesign, Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
+            TextBox4.Text = db.TableDefs("Tblstudent").Fields("FirstName").Size
+            TextBox5.Text = db.TableDefs("Tblstudent").Fields("LastName").Size
 
 
             ' Both sizes must match, FirstName 20 and LastName 50; one wrong size gives no.
@@ -392,10 +393,11 @@ Partial Public Class test
 
     End Sub
     ''' <summary>
-    ''' Reopens the file and shows the Size of FirstName; the class-level db is closed at the end.
+    ''' Reopens the file and shows the Size of FirstName; the class-level db is closed and set to Nothing at the end.
     ''' </summary>
     Sub SizeX()
 
+        If db IsNot Nothing Then db.Close()
         db = Nothing
         dbe = Nothing
         dbe = New Microsoft.Office.Interop.Access.Dao.DBEngine
@@ -418,6 +420,7 @@ Partial Public Class test
         Next
 
         db.Close()
+        db = Nothing
 
     End Sub
     Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
@@ -481,6 +484,7 @@ Partial Public Class test
 
                 rs = Nothing
                 tbstudent2 = Nothing
+                db.Close()
 
             Else
                 ' A missing Tblstudent adds one to the fault count.

@@ -70,6 +70,7 @@ Partial Public Class test
 
             If blInvoice_number = True Then
                 strSql = "SELECT [" & ColumnName2.Trim & "] FROM [" & Tablename & "];"
+                If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName2).Type
                 If Str_Result = 4 Then rsInvoice_number = True
@@ -77,6 +78,7 @@ Partial Public Class test
 
             If blcustomer = True Then
                 strSql = "SELECT [" & ColumnName3.Trim & "] FROM [" & Tablename & "];"
+                If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName3).Type
                 If Str_Result = 10 Then rseCustomer = True
@@ -84,17 +86,19 @@ Partial Public Class test
 
             If blSum_invoices = True Then
                 strSql = "SELECT [" & ColumnName4.Trim & "] FROM [" & Tablename & "];"
+                If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName4).Type
                 If Str_Result = 5 Then rsSum_invoices = True
             End If
-            rsAccess.Close()
+            If rsAccess IsNot Nothing Then rsAccess.Close()
             rsAccess = Nothing
             If rsid And rsInvoice_number And rseCustomer And rsSum_invoices Then
                 MsgBox("ok")
             Else
                 MsgBox("no")
             End If
+            db.Close()
             dbe = Nothing
             db = Nothing
         Else

@@ -37,7 +37,7 @@ Partial Public Class test
         ' GetValue returns Nothing when the value name is absent.
         Dim c = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop\WindowMetrics", "IconSpacing", Nothing)
         Dim d = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Control Panel\Desktop\WindowMetrics", "IconVerticalSpacing", Nothing)
-        If c = "-1155" And d = "-1155" Then
+        If c = "-1125" And d = "-1125" Then
             MsgBox("ok")
         Else
             MsgBox("no")
@@ -54,6 +54,7 @@ Partial Public Class test
             ' The region is rebuilt on every paint, so the elliptical clip follows the button's
             ' current client size.
             Region = New Region(grPath)
+            grPath.Dispose()
             MyBase.OnPaint(e)
         End Sub
     End Class
@@ -67,8 +68,9 @@ Partial Public Class test
     End Sub
 
     Private Sub Button56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button56.Click
-        ' Each click starts a new Access instance and replaces acc. Button72 uses this same
+        ' Each click quits the Access instance in acc and starts a new one. Button72 uses this same
         ' instance, so it depends on this handler having run first.
+        If acc IsNot Nothing Then acc.Quit()
         acc = New Microsoft.Office.Interop.Access.Application
         acc.OpenCurrentDatabase("c:\access\test.accdb", False, "")
         If Not acc.Visible Then
@@ -167,7 +169,7 @@ Partial Public Class test
     End Sub
 
     Private Sub Button62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button62.Click
-        If shXL.Range("f5").VerticalAlignment = Excel.XlHAlign.xlHAlignRight Then
+        If shXL.Range("f5").VerticalAlignment = Excel.XlVAlign.xlVAlignCenter Then
             MsgBox("ok")
         Else
             MsgBox("no")
@@ -280,8 +282,8 @@ Partial Public Class test
                                         ' acSaveYes keeps any design changes to the report when it
                                         ' closes.
                                         acc.DoCmd.Close(AcObjectType.acReport, AccObj.Name, AcCloseSave.acSaveYes)
-                                        ' Exit For leaves only the property loop, so later
-                                        ' matching controls are still examined.
+                                        ' Exit For leaves the property loop; the control loop
+                                        ' stops below, as the report is closed.
                                         Exit For
                                     Else
                                         MsgBox("no")
@@ -292,6 +294,7 @@ Partial Public Class test
                                 End If
                             Next objAccProperty
                         End If
+                        If objAccReport Is Nothing Then Exit For
                     Next
                 End If
                 objAccReport = Nothing

@@ -276,6 +276,7 @@ Public Class ScreensTests
     <Fact>
     Public Sub Test_harness_ends_Access_and_its_checks_pass_and_fail_by_the_work_in_each_application()
         Dim shown As New List(Of String)
+        Dim checks As New List(Of String), faults As Integer
         Dim t As test = Nothing
         Dim msaccess = Fake("msaccess.exe")
         Dim drafts = New Outlook.Application().GetNamespace("MAPI").GetDefaultFolder(Outlook.OlDefaultFolders.olFolderDrafts).Items
@@ -355,10 +356,83 @@ Public Class ScreensTests
                End Sub).
             Answer(DialogResult.OK, AddressOf shown.Add).
             Answer(DialogResult.OK, AddressOf shown.Add).
+            Do(Sub()
+                   ' Access forms: Form1's gender combo with TextBox3's value list gives one ok, with another form there.
+                   Dim acc As Access.Application = Field(t, "acc")
+                   acc.DoCmd.Close(Access.AcObjectType.acForm, acc.CreateForm().Name, Access.AcCloseSave.acSaveYes)
+                   acc.DoCmd.OpenForm("Form1")
+                   With acc.CreateControl("Form1", CType(111, Access.AcControlType))
+                       .Name = "Cmbgender"
+                       .Properties("RowSource").Value = "مرد;زن"
+                       .Properties("RowSourceType").Value = "Value List"
+                   End With
+                   t.TextBox3.Text = "مرد;زن"
+                   t.Button19.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub()
+                   Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(b) b.GetType().Name = "MessageBoxForm" AndAlso b.Visible)
+                   ' Access reports: Report1 after another report; its LastName control, then four more, the fifth coloured.
+                   Dim acc As Access.Application = Field(t, "acc")
+                   acc.CreateReport().Name = "Invoices"
+                   acc.DoCmd.Close(Access.AcObjectType.acReport, "Invoices", Access.AcCloseSave.acSaveYes)
+                   Dim report = acc.CreateReport()
+                   For n = 1 To 5
+                       acc.CreateReportControl(report.Name, Access.AcControlType.acTextBox, , , "LastName")
+                   Next
+                   report.Controls(0).Name = "LastName"
+                   report.Controls(4).BackColor = 3315300
+                   acc.DoCmd.Close(Access.AcObjectType.acReport, report.Name, Access.AcCloseSave.acSaveYes)
+                   t.Button22.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub()
+                   faults = falsequ_a
+                   t.Button72.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub()
+                   Assert.Equal(faults, falsequ_a)
+                   ' Access tables: Button24 without Tblstudent counts a fault; after SizeX it reads the sizes.
+                   t.Button24.PerformClick()
+                   Assert.Equal(faults + 1, falsequ_a)
+                   Dim db = New Access.Dao.DBEngine().OpenDatabase(database_path)
+                   Dim student = db.CreateTableDef("Tblstudent")
+                   student.Fields.Append(student.CreateField("FirstName", 10, 20))
+                   student.Fields.Append(student.CreateField("LastName", 10, 50))
+                   db.TableDefs.Append(student)
+                   t.Button26.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub() t.Button24.PerformClick()).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub()
+                   ' Button25: Tbl_order with none of its four columns gives no.
+                   Dim db = New Access.Dao.DBEngine().OpenDatabase(database_path)
+                   Dim order = db.CreateTableDef("Tbl_order")
+                   order.Fields.Append(order.CreateField("Total", 5))
+                   db.TableDefs.Append(order)
+                   t.Button25.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub() t.Button54.PerformClick()).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Answer(DialogResult.OK, AddressOf checks.Add).
+            Do(Sub()
+                   ' Excel: F5 centred vertically passes.
+                   t.Button28.PerformClick()
+                   CType(Field(t, "shXL"), Excel.Worksheet).Range("F5").VerticalAlignment = Excel.XlVAlign.xlVAlignCenter
+                   t.Button62.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, AddressOf checks.Add).
             Run()
         Assert.Equal({"ok", "no", "ok", "no",
                       "1", "admin@test.example", "درخواست مرخصی", "ok", "1", "admin@test.example", "سلام",
                       "70.85", "ok", "36", "no"}, shown)
+        Assert.Equal({"ok", "3315300", "ok", "LastName", "ok", "20", "ok", "no", "ok", "-1125", "-1125", "ok"}, checks)
     End Sub
 
     <Fact>

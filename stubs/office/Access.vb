@@ -179,6 +179,7 @@ Namespace Microsoft.Office.Interop.Access
                 If String.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase) Then
                     If save Then Keep(saved, o)
                     open.Remove(o)
+                    o.Controls.Closed = True
                 End If
             Next
         End Sub
@@ -219,6 +220,7 @@ Namespace Microsoft.Office.Interop.Access
             Dim o = saved.FirstOrDefault(Function(x) String.Equals(x.Name, name, StringComparison.OrdinalIgnoreCase))
             If o Is Nothing Then Throw New ArgumentException("There is no object named " & name & ".")
             If Not open.Contains(o) Then open.Add(o)
+            o.Controls.Closed = False
         End Sub
 
         ''' <summary>Only checks that the table is there: tables are not held open here.</summary>
@@ -276,7 +278,7 @@ Namespace Microsoft.Office.Interop.Access
         Public Property RecordSource As String = ""
         Public Property Caption As String = ""
         Public Property Width As Integer
-        Public ReadOnly Property Controls As New OfficeList(Of Control) With {.Base = 0}
+        Public ReadOnly Property Controls As New ControlList With {.Base = 0}
         Private ReadOnly Sections As New Dictionary(Of Integer, Section)
         Private Made As Integer
 
@@ -320,6 +322,19 @@ Namespace Microsoft.Office.Interop.Access
             Made += 1
             Controls.L.Add(c)
             Return c
+        End Function
+    End Class
+
+    ''' <summary>A form's or report's controls: walking them fails once it is closed, as in Access.</summary>
+    Public Class ControlList
+        Inherits OfficeList(Of Control)
+        Friend Closed As Boolean
+
+        Public Shadows Iterator Function GetEnumerator() As IEnumerator
+            For Each c In L.ToArray()
+                If Closed Then Throw New InvalidOperationException("The object is closed.")
+                Yield c
+            Next
         End Function
     End Class
 

@@ -97,7 +97,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
             Return rs
         End Function
 
+        ''' <summary>Closing a closed database fails, as in DAO.</summary>
         Public Sub Close()
+            If Store Is Nothing Then Throw New InvalidOperationException("The database is closed.")
             Store = Nothing
         End Sub
     End Class

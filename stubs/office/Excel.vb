@@ -6,6 +6,10 @@ Namespace Microsoft.Office.Interop.Excel
         xlHAlignRight = -4152
     End Enum
 
+    Public Enum XlVAlign
+        xlVAlignCenter = -4108
+    End Enum
+
     Public Enum XlUnderlineStyle
         xlUnderlineStyleSingle = 2
     End Enum
