@@ -14,8 +14,17 @@ Public Module WmiGetObject
         ''' <summary>SELECT * FROM Win32_Process WHERE Name = 'X.EXE': the running processes of that image name.</summary>
         Public Function ExecQuery(query As String) As List(Of Process)
             Dim image As String = Regex.Match(query, "Name\s*=\s*'([^']*)'", RegexOptions.IgnoreCase).Groups(1).Value
-            Return Process.GetProcesses().Where(Function(p) String.Equals(p.ProcessName & ".exe", image, StringComparison.OrdinalIgnoreCase) OrElse
-                                                    String.Equals(p.ProcessName, image, StringComparison.OrdinalIgnoreCase)).ToList()
+            Return Process.GetProcesses().Where(Function(p) String.Equals(ImageName(p) & ".exe", image, StringComparison.OrdinalIgnoreCase) OrElse
+                                                    String.Equals(ImageName(p), image, StringComparison.OrdinalIgnoreCase)).ToList()
+        End Function
+
+        ''' <summary>A process that ends while the list is read has no name, and matches nothing.</summary>
+        Private Shared Function ImageName(p As Process) As String
+            Try
+                Return p.ProcessName
+            Catch ex As InvalidOperationException
+                Return ""
+            End Try
         End Function
     End Class
 End Module
