@@ -216,6 +216,12 @@ Partial Public Class Frmaz_amali
 
         DataGridView1.AutoGenerateColumns = False
         DataGridView1.DataSource = JsonConvert.DeserializeObject(Of DataTable)(responseFromServer)
+        If DataGridView1.RowCount = 0 Then
+            MessageBox.Show("کاربر گرامی مشکلی به وجود آمده لطفاً مجدد تلاش کنید", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Dispose()
+            Frm_main.Show()
+            Exit Function
+        End If
         'mark create exam
 
 

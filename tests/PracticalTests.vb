@@ -34,6 +34,20 @@ Public Class PracticalTests
     <Fact>
     Public Sub A_practical_pretest_grades_the_work_in_Excel_with_review_and_scores_it()
         Dim pretests = CInt(Service.Student("0012345678")("pretests"))
+        ' With no questions for the skill (Windows), no exam starts and no pretest is counted.
+        Dim windows = Service.Data()("practical").Where(Function(q) CInt(q("id_skill")) = 1).ToList()
+        Dim refusal As String = Nothing
+        windows.ForEach(Sub(q) q("id_skill") = 0)
+        Try
+            Call Service.StartPretest(0, 1).
+                Answer(DialogResult.OK, Sub(text) refusal = text).
+                OnForm(Of Frm_main)(Sub(main) main.Close()).
+                Run(30)
+        Finally
+            windows.ForEach(Sub(q) q("id_skill") = 1)
+        End Try
+        Assert.Equal("کاربر گرامی مشکلی به وجود آمده لطفاً مجدد تلاش کنید", refusal)
+        Assert.Equal(pretests, CInt(Service.Student("0012345678")("pretests")))
         Dim codes As New List(Of String), fonts As New List(Of Single), places As New List(Of String)
         Dim score As String = Nothing, verdict As String = Nothing, saved As String = Nothing
         Call Service.StartPretest(2, 1).
