@@ -137,7 +137,7 @@ Partial Public Class Frmaz_amali
 
             Dim Result As Boolean = False
             For lngCount1 = otkFolderInbox.Items.Count To 1 Step -1
-                Dim otkMailItem1 As Microsoft.Office.Interop.Outlook.ContactItem = otkFolderInbox.Items.Item(lngCount1)
+                Dim otkMailItem1 As Object = otkFolderInbox.Items.Item(lngCount1)
                 otkMailItem1.Delete()
             Next
             otkApp1 = Nothing

@@ -196,6 +196,9 @@ Public Class PracticalTests
     Public Sub Check_ans_marks_a_right_answer_and_only_counts_a_wrong_one(skill As Integer, code As String)
         Dim marks As New List(Of String)
         Dim exam As Frmaz_amali = Nothing
+        ' Outlook's exam starts from an empty contacts folder, a contact group in it or not.
+        Dim contacts = New Outlook.Application().GetNamespace("MAPI").GetDefaultFolder(Outlook.OlDefaultFolders.olFolderContacts).Items
+        If skill = 5 Then contacts.Add() : contacts.Add(Outlook.OlItemType.olDistributionListItem)
         Call New Script().
             Do(Sub()
                    pretest = True
@@ -219,5 +222,6 @@ Public Class PracticalTests
                End Sub).
             Run(30)
         Assert.Equal({"0 0 1", "1 1 1"}, marks)
+        Assert.Equal(0, contacts.Count)
     End Sub
 End Class

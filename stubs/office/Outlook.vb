@@ -11,6 +11,10 @@ Namespace Microsoft.Office.Interop.Outlook
         olImportanceHigh = 2
     End Enum
 
+    Public Enum OlItemType
+        olDistributionListItem = 7
+    End Enum
+
     ''' <summary>Outlook runs once: every Application reaches the same session and its folders.</summary>
     <ProgId("Outlook.Application")>
     Public Class Application
@@ -80,9 +84,9 @@ Namespace Microsoft.Office.Interop.Outlook
             Me.Contacts = contacts
         End Sub
 
-        ''' <summary>The new item is in the folder at once.</summary>
+        ''' <summary>The new item is in the folder at once; in a contacts folder, olDistributionListItem makes a contact group.</summary>
         Public Function Add(Optional Type As Object = Nothing) As Object
-            Dim i As Object = If(Contacts, CObj(New ContactItem(Me)), New MailItem(Me))
+            Dim i As Object = If(Contacts, If(Type IsNot Nothing AndAlso CInt(Type) = OlItemType.olDistributionListItem, CObj(New DistListItem(Me)), New ContactItem(Me)), New MailItem(Me))
             L.Add(i)
             Return i
         End Function
@@ -108,6 +112,19 @@ Namespace Microsoft.Office.Interop.Outlook
     End Class
 
     Public Class ContactItem
+        Private ReadOnly Owner As Items
+
+        Friend Sub New(owner As Items)
+            Me.Owner = owner
+        End Sub
+
+        Public Sub Delete()
+            Owner.L.Remove(Me)
+        End Sub
+    End Class
+
+    ''' <summary>A contact group.</summary>
+    Public Class DistListItem
         Private ReadOnly Owner As Items
 
         Friend Sub New(owner As Items)
