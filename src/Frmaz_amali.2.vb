@@ -153,7 +153,7 @@ Partial Public Class Frmaz_amali
             ' changes Count and the indices of the rest.
             For i001 = 1 To otkOutFolder.Folders.Count
                 If otkOutFolder.Folders(i001).Name.Trim() = "icdl" Then
-                    otkOutFolder.Folders.Item("icdl").Delete()
+                    otkOutFolder.Folders(i001).Delete()
                     Exit For
                 End If
 
