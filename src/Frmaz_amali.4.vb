@@ -194,15 +194,15 @@ Partial Public Class Frmaz_amali
     End Sub
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
+        If (sec = 0 And minute > 0) Then
+            sec = 60
+            minute -= 1
+        End If
+
         If sec > 0 Then
             If minute >= 0 Then
                 sec -= 1
             End If
-        End If
-
-        If (sec = 0 And minute > 0) Then
-            sec = 60
-            minute -= 1
         End If
 
 
@@ -232,7 +232,6 @@ Partial Public Class Frmaz_amali
             .Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
         End With
         System.Runtime.InteropServices.Marshal.ReleaseComObject(newTable)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(curDoc)
     End Sub
     Private Sub InsertTable2(ByVal rowCount As Integer,
                             ByVal columnCount As Integer)
@@ -252,7 +251,6 @@ Partial Public Class Frmaz_amali
             .Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
         End With
         System.Runtime.InteropServices.Marshal.ReleaseComObject(newTable)
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(curDoc)
     End Sub
 
     Private Sub Btnexit_Click(sender As System.Object, e As System.EventArgs) Handles Btnexit.Click
