@@ -233,7 +233,7 @@ Partial Public Class Frmaz_amali
 
         ' Create a text Control on the report In the detail section
         Dim txtFirstName As Microsoft.Office.Interop.Access.TextBox
-        txtFirstName = acc.CreateReportControl(repObject.Name, Microsoft.Office.Interop.Access.AcControlType.acTextBox, Microsoft.Office.Interop.Access.AcSection.acDetail, , "txtFirstName")
+        txtFirstName = acc.CreateReportControl(repObject.Name, Microsoft.Office.Interop.Access.AcControlType.acTextBox, Microsoft.Office.Interop.Access.AcSection.acDetail, , "FirstName")
 
         ' Create a label Control on the report In the page header Section
         Dim lblFirstName As Microsoft.Office.Interop.Access.Label
@@ -246,12 +246,12 @@ Partial Public Class Frmaz_amali
         lblFirstName.Width = 2000
         lblFirstName.Height = 300
         lblFirstName.FontBold = True
-        ' The report is saved under strReportName before it is closed.
-        acc.DoCmd.Save(Microsoft.Office.Interop.Access.AcObjectType.acReport, strReportName)
+        ' With no object type, the active object, the new report, is saved under strReportName before it is closed.
+        acc.DoCmd.Save(, strReportName)
         ' Close report
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acReport,
-        Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes,
-        Microsoft.Office.Interop.Access.AcCloseSave.acSavePrompt)
+        strReportName,
+        Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         acc.DoCmd.OpenReport(strReportName, Microsoft.Office.Interop.Access.AcView.acViewPreview)
         acc.CloseCurrentDatabase()
         acc.Quit(Microsoft.Office.Interop.Access.AcQuitOption.acQuitSaveAll)

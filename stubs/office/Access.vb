@@ -19,6 +19,7 @@ Namespace Microsoft.Office.Interop.Access
     End Enum
 
     Public Enum AcObjectType
+        acDefault = -1
         acTable = 0
         acForm = 2
         acReport = 3
@@ -128,12 +129,14 @@ Namespace Microsoft.Office.Interop.Access
         Public Function CreateForm(Optional Database As Object = Nothing, Optional FormTemplate As Object = Nothing) As Form
             Dim f As New Form With {.Name = FreeName("Form", Db.Forms.Concat(Forms.L))}
             Forms.L.Add(f)
+            DoCmd.Active = f
             Return f
         End Function
 
         Public Function CreateReport(Optional Database As Object = Nothing, Optional ReportTemplate As Object = Nothing) As Report
             Dim r As New Report With {.Name = FreeName("Report", Db.Reports.Concat(Reports.L))}
             Reports.L.Add(r)
+            DoCmd.Active = r
             Return r
         End Function
 
@@ -163,6 +166,8 @@ Namespace Microsoft.Office.Interop.Access
     Public Class DoCmd
         Private ReadOnly App As Application
         Friend Warnings As Boolean = True, Maximized As Boolean
+        ' The active object: the form or report last created or opened.
+        Friend Active As FormOrReport
 
         Friend Sub New(app As Application)
             Me.App = app
@@ -191,10 +196,17 @@ Namespace Microsoft.Office.Interop.Access
             If i < 0 Then saved.Add(o) Else saved(i) = o
         End Sub
 
-        ''' <summary>Saves the open object of that name; with no such object, the last one opened is saved under the name.</summary>
-        Public Sub Save(ObjectType As AcObjectType, ObjectName As String)
+        ''' <summary>
+        ''' Saves the open object of that name; with no such object, the last one opened is saved under the name.
+        ''' With no type, the active object is saved, under the name if one is given.
+        ''' </summary>
+        Public Sub Save(Optional ObjectType As AcObjectType = AcObjectType.acDefault, Optional ObjectName As String = "")
             If ObjectType = AcObjectType.acForm Then Store(App.Forms.L, App.Db.Forms, ObjectName)
             If ObjectType = AcObjectType.acReport Then Store(App.Reports.L, App.Db.Reports, ObjectName)
+            If ObjectType = AcObjectType.acDefault AndAlso Active IsNot Nothing Then
+                If ObjectName <> "" Then Active.Name = ObjectName
+                If TypeOf Active Is Form Then Keep(App.Db.Forms, CType(Active, Form)) Else Keep(App.Db.Reports, CType(Active, Report))
+            End If
         End Sub
 
         Private Shared Sub Store(Of T As FormOrReport)(open As List(Of T), saved As List(Of T), name As String)
@@ -210,10 +222,12 @@ Namespace Microsoft.Office.Interop.Access
                             Optional WhereCondition As Object = Nothing, Optional DataMode As AcFormOpenDataMode = AcFormOpenDataMode.acFormPropertySettings,
                             Optional WindowMode As AcWindowMode = AcWindowMode.acWindowNormal, Optional OpenArgs As Object = Nothing)
             Open(App.Forms.L, App.Db.Forms, FormName)
+            Active = App.Forms(FormName)
         End Sub
 
         Public Sub OpenReport(ReportName As String, Optional View As AcView = AcView.acViewNormal)
             Open(App.Reports.L, App.Db.Reports, ReportName)
+            Active = App.Reports(ReportName)
         End Sub
 
         Private Shared Sub Open(Of T As FormOrReport)(open As List(Of T), saved As List(Of T), name As String)
