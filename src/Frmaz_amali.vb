@@ -118,7 +118,7 @@ Partial Public Class Frmaz_amali
         Dim content As String = jsonString.Replace("[", "").Replace("]", "")
 
         ' Split the string into rows
-        Dim rows As String() = content.Split("}"c)
+        Dim rows As String() = content.Split({"}"c}, StringSplitOptions.RemoveEmptyEntries)
 
         ' Get column headers
         Dim headers As New List(Of String)()
