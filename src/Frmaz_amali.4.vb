@@ -458,15 +458,15 @@ Partial Public Class Frmaz_amali
             Dim national_code As String
             national_code = GetSetting("Evremex", "setting", "national_code", "")
             close_app()
-            Timer3.Enabled = True
             Try
                 d = Date.Today
-                If (Not GlobalVariables.pretest) Then
-                    Record_test_result("http://exam-center.example/Test_centers/Save_score.php", Val(Txtid_test.Text), TextBox2.Text)
+                If (Not GlobalVariables.pretest) AndAlso Not Record_test_result("http://exam-center.example/Test_centers/Save_score.php", Val(Txtid_test.Text), TextBox2.Text) Then
+                    MessageBox.Show("خطا در ثبت نمره", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Catch ex As Exception
-
+                MessageBox.Show("خطا در ثبت نمره", "خطا", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
+            Timer3.Enabled = True
             frmStatus.ShowDialog("لطفاً اندکی صبر نمایید...")
             Me.Hide()
         End If
