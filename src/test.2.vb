@@ -120,9 +120,7 @@ Partial Public Class test
         For Each f In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(f.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim frm As Microsoft.Office.Interop.Access.Form
-            ' Form1 is read from Forms() before the name check, so it must already be open when
-            ' any earlier form in AllForms is visited.
-            frm = acc.Forms("Form1")
+            frm = acc.Forms(f.Name)
             If f.Name = "Form1" Then
                 ' The check passes only when Form1's close button is turned off.
                 If acc.Forms("Form1").CloseButton = True Then
@@ -228,11 +226,11 @@ Partial Public Class test
         acc = New Microsoft.Office.Interop.Access.Application
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         For Each f In acc.CurrentProject.AllForms
-            ' Both branches below end the loop, so only the first form in AllForms is opened, and
-            ' Form1 must be that form.
+            ' Forms before Form1 are passed over; both branches below end the loop at Form1.
+            If f.Name <> "Form1" Then Continue For
             acc.DoCmd.OpenForm(f.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
 
-            MsgBox(acc.Forms("Form1")(2).BackColor)
+            MsgBox(acc.Forms("Form1")(0).BackColor)
             ' The control is taken by position in the Controls collection, so reordering controls
             ' changes which one is checked.
             If acc.Forms("Form1")(0).BackColor = 2366701 Then

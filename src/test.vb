@@ -49,7 +49,7 @@ Partial Public Class test
             ' running the form.
             acc.DoCmd.OpenForm(rel.Name, 1)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms("frmstudent")
+            formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
                 If acc.Forms("frmstudent").Caption = "ali" Then
                     rightqu_a += 1
@@ -78,7 +78,7 @@ Partial Public Class test
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, 1)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms("frmstudent")
+            formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
                 ' Section 0 is the detail section. RGB puts red in the low byte, so RGB(255, 0, 0)
                 ' is 255.
@@ -108,7 +108,7 @@ Partial Public Class test
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, 1)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms("frmstudent")
+            formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
                 ' Neither result changes the counters here. Only another form in the database
                 ' counts as wrong.
@@ -136,7 +136,7 @@ Partial Public Class test
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, 1)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms("frmstudent")
+            formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
                 ' As in Button3, neither result changes the counters.
                 If acc.Forms("frmstudent").CloseButton = False Then

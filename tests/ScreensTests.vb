@@ -311,6 +311,35 @@ Public Class ScreensTests
                End Sub).
             Answer(DialogResult.OK, AddressOf shown.Add).
             Do(Sub()
+                   ' Access, with another form listed before Form1: the frmstudent checks (Buttons 1 to 4)
+                   ' count it wrong; Form1's checks pass it over.
+                   Call New Access.Application().NewCurrentDatabase(database_path)
+                   t.Button13.PerformClick()
+                   Dim acc As Access.Application = Field(t, "acc")
+                   acc.CreateForm()
+                   acc.DoCmd.Save(Access.AcObjectType.acForm, "Switchboard")
+                   acc.DoCmd.Close(Access.AcObjectType.acForm, "Switchboard", Access.AcCloseSave.acSaveYes)
+                   acc.CreateForm().CloseButton = False
+                   acc.CreateControl("Form1", Access.AcControlType.acTextBox).BackColor = 2366701
+                   acc.CreateControl("Form1", Access.AcControlType.acLabel)
+                   acc.CreateControl("Form1", CType(104, Access.AcControlType)).Properties("OnClickEmMacro").Value = t.RichTextBox2.Text
+                   Dim last = acc.CreateControl("Form1", CType(104, Access.AcControlType))
+                   last.Name = "CmdLast"
+                   last.Properties("OnClickEmMacro").Value = String.Join(vbLf, {"Version =196611", "ColumnsShown =0", "Begin", t.TxtGoToRecord.Text,
+                                                                                 "    Argument =""-1""", "    Argument =""""", "    Argument =""3""", "End"})
+                   acc.DoCmd.Close(Access.AcObjectType.acForm, "Form1", Access.AcCloseSave.acSaveYes)
+                   Dim wrong = falsequ_a
+                   For Each b In {t.Button1, t.Button2, t.Button3, t.Button4}
+                       b.PerformClick()
+                   Next
+                   Assert.Equal(wrong + 4, falsequ_a)
+                   t.Button8.PerformClick()
+               End Sub).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("ok", s)).
+            Do(Sub() t.Button12.PerformClick()).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("2366701", s)).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("ok", s)).
+            Do(Sub()
                    ' Excel: C5 holding =2+2 passes, the number 4 fails.
                    t.Button28.PerformClick()
                    CType(Field(t, "shXL"), Excel.Worksheet).Range("C5").Formula = "=2+2"
