@@ -64,7 +64,7 @@ Partial Public Class test
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim fr As Microsoft.Office.Interop.Access.Form
         Dim i As Microsoft.Office.Interop.Access.Control
-        Dim p As Microsoft.Office.Interop.Access.Dao.Property
+        Dim p As Microsoft.Office.Interop.Access.AccessProperty
         For Each f In acc.CurrentProject.AllForms
             If f.Name = "Form1" Then
                 acc.DoCmd.OpenForm(f.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -252,7 +252,7 @@ Partial Public Class test
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Dim fr As Microsoft.Office.Interop.Access.Form
         Dim i As Microsoft.Office.Interop.Access.Control
-        Dim p As Microsoft.Office.Interop.Access.Dao.Property
+        Dim p As Microsoft.Office.Interop.Access.AccessProperty
         For Each f In acc.CurrentProject.AllForms
             If f.Name = "Form1" Then
                 acc.DoCmd.OpenForm(f.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -320,7 +320,7 @@ Partial Public Class test
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Dim fr As Microsoft.Office.Interop.Access.Form
         Dim i As Microsoft.Office.Interop.Access.Control
-        Dim p As Microsoft.Office.Interop.Access.Dao.Property
+        Dim p As Microsoft.Office.Interop.Access.AccessProperty
         Dim str As Boolean = False
         For Each f In acc.CurrentProject.AllForms
             If f.Name = "Form1" Then

@@ -312,7 +312,7 @@ Public Class ScreensTests
             Answer(DialogResult.OK, AddressOf shown.Add).
             Do(Sub()
                    ' Access, with another form listed before Form1: the frmstudent checks (Buttons 1 to 4)
-                   ' count it wrong; Form1's checks pass it over.
+                   ' count it wrong; Form1's checks pass it over and read its controls' Access properties.
                    Call New Access.Application().NewCurrentDatabase(database_path)
                    t.Button13.PerformClick()
                    Dim acc As Access.Application = Field(t, "acc")
@@ -336,9 +336,23 @@ Public Class ScreensTests
                    t.Button8.PerformClick()
                End Sub).
             Answer(DialogResult.OK, Sub(s) Assert.Equal("ok", s)).
+            Do(Sub() t.Button7.PerformClick()).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("True", s)).
+            Do(Sub() t.Button17.PerformClick()).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("3", s)).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("ok", s)).
             Do(Sub() t.Button12.PerformClick()).
             Answer(DialogResult.OK, Sub(s) Assert.Equal("2366701", s)).
             Answer(DialogResult.OK, Sub(s) Assert.Equal("ok", s)).
+            Do(Sub() t.Button14.PerformClick()).
+            Answer(DialogResult.OK, Sub(s) Assert.Equal("Name = Text0", s))
+        ' Button14 shows one box for each of Text0's properties.
+        Dim probe As New Access.Application()
+        probe.NewCurrentDatabase("probe.accdb")
+        For n As Integer = 2 To probe.CreateControl(probe.CreateForm().Name, Access.AcControlType.acTextBox).Properties.Count
+            script.Answer(DialogResult.OK)
+        Next
+        script.
             Do(Sub()
                    ' Excel: C5 holding =2+2 passes, the number 4 fails.
                    t.Button28.PerformClick()

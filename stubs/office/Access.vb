@@ -377,12 +377,27 @@ Namespace Microsoft.Office.Interop.Access
         Public Property BackColor As Integer = 16777215
     End Class
 
+    ''' <summary>A control's property: Access's own kind, not DAO's.</summary>
+    Public Class AccessProperty
+        Public Property Name As String
+        Public Property Value As Object
+
+        ''' <summary>Properties from name, value pairs, in that order.</summary>
+        Friend Shared Function Bag(ParamArray pairs() As Object) As OfficeList(Of AccessProperty)
+            Dim b As New OfficeList(Of AccessProperty) With {.Base = 0}
+            For i = 0 To pairs.Length - 1 Step 2
+                b.L.Add(New AccessProperty With {.Name = CStr(pairs(i)), .Value = pairs(i + 1)})
+            Next
+            Return b
+        End Function
+    End Class
+
     ''' <summary>
     ''' A control keeps all its settings in Properties, in Access's order (ControlType before the
     ''' sources, Section and Caption); the named members read and write them there.
     ''' </summary>
     Public Class Control
-        Public ReadOnly Property Properties As DaoList(Of [Property]) = [Property].Bag(
+        Public ReadOnly Property Properties As OfficeList(Of AccessProperty) = AccessProperty.Bag(
             "Name", "", "ControlType", 0, "ControlSource", "", "RowSource", "", "RowSourceType", "", "Section", 0,
             "Caption", "", "Visible", True, "Left", 0, "Top", 0, "Width", 0, "Height", 0, "BackColor", 16777215,
             "FontBold", False, "OnClickEmMacro", "")
