@@ -285,6 +285,7 @@ Partial Public Class test
             ' Attributes is a DAO bit field and is shown as one combined number.
             MsgBox("Rel Name: " & rel.Name & " - Table: " & rel.Table & " - Foreign table: " & rel.ForeignTable & " - Attributes: " & rel.Attributes)
         Next
+        db.Close()
     End Sub
     Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         For i As Integer = 0 To RichTextBox1.Lines.Length - 1
@@ -381,15 +382,14 @@ Partial Public Class test
                 Dim chars As String = TextBox1.Text
 
                 Dim charArray() As Char = chars.ToCharArray()
-
+                TextBox2.Text = String.Empty
 
                 For Each C As Char In charArray
 
 
                     If Char.IsDigit(C) Then
 
-                        ' TextBox2 is never cleared here, so digits from earlier runs stay in
-                        ' front; for example, a line "x = 3" appends "3".
+                        ' TextBox2 gets this line's digits; for example, a line "x = 3" gives "3".
                         TextBox2.Text = TextBox2.Text & C
 
                     End If

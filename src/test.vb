@@ -193,7 +193,7 @@ Partial Public Class test
             .AllowAdditions = False 'record
             .AllowFilters = False
             .ShortcutMenu = False
-            .ViewsAllowed = 0      '0 =Form View
+            .ViewsAllowed = 1      '1 =Form View
 
 
             ' Save option 1 keeps the new form in the database under the name Access generated for
