@@ -209,7 +209,8 @@ Partial Public Class test
         Dim oMail As Microsoft.Office.Interop.Outlook.MailItem
         Dim i As Integer
         Dim word As Boolean = False
-        For i = 1 To oItems.Count
+        ' From the last draft back, so a delete shifts none of the drafts still to be read.
+        For i = oItems.Count To 1 Step -1
             oMail = CType(oItems.Item(i), Microsoft.Office.Interop.Outlook.MailItem)
             MsgBox(oMail.To)
             MsgBox(oMail.BCC)

@@ -354,6 +354,24 @@ Public Class ScreensTests
         Next
         script.
             Do(Sub()
+                   ' Outlook: a résumé draft before another is deleted, and the other is still read.
+                   For Each d As Outlook.MailItem In drafts
+                       d.Delete()
+                   Next
+                   For Each subject In {"رزومه", "سلام"}
+                       Dim m As Outlook.MailItem = drafts.Add()
+                       m.To = "job@mail.example"
+                       m.Subject = subject
+                   Next
+                   t.Button11.PerformClick()
+               End Sub)
+        ' Four boxes for each draft, and ok.
+        For n As Integer = 1 To 9
+            script.Answer(DialogResult.OK)
+        Next
+        script.
+            Do(Sub() Assert.Equal({"سلام"}, drafts.Cast(Of Outlook.MailItem)().Select(Function(m) m.Subject))).
+            Do(Sub()
                    ' Excel: C5 holding =2+2 passes, the number 4 fails.
                    t.Button28.PerformClick()
                    CType(Field(t, "shXL"), Excel.Worksheet).Range("C5").Formula = "=2+2"
