@@ -63,7 +63,7 @@ Public Class frmaccess
                     Dim txtname As String = "Text0"
                     For Each ctl As Access.Control In frm1.Controls
                         If ctl.Name = "Text0" Then
-                            For Each pr As Dao.Property In ctl.Properties
+                            For Each pr As Access.AccessProperty In ctl.Properties
                                 If pr.Name.ToString() = "Visible" Then
 
                                     MsgBox(pr.Value.ToString())
@@ -87,7 +87,7 @@ Public Class frmaccess
                 End If
             Next
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 End Class

@@ -11,7 +11,7 @@ Partial Public Class test
         Dim acf As Microsoft.Office.Interop.Access.Form
         Dim str5 As String
         Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.Dao.Property
+        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
         Dim problem1 As Boolean = False
         Dim problem2 As Boolean = False
         Dim problem3 As Boolean = False
@@ -202,7 +202,7 @@ Partial Public Class test
         Dim acf As Microsoft.Office.Interop.Access.Form
         Dim str5 As String
         Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.Dao.Property
+        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
 
         Dim problem1 As Boolean = False
 
@@ -273,7 +273,7 @@ Partial Public Class test
 
         Dim label0 As Microsoft.Office.Interop.Access.Report
         Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.Dao.Property
+        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
         Dim problem1 As Boolean = False
         Dim problem2 As Boolean = False
         Dim problem3 As Boolean = False

@@ -78,7 +78,7 @@ Partial Public Class test
         End If
         Dim objAccForm As Microsoft.Office.Interop.Access.Form
         Dim objAccCtrl As Microsoft.Office.Interop.Access.Control
-        Dim objAccProperty As Microsoft.Office.Interop.Access.Dao.Property
+        Dim objAccProperty As Microsoft.Office.Interop.Access.AccessProperty
         Dim isAccLabel As Boolean = False
         Dim isAccCaption As Boolean = False
         Dim isAccForm As Boolean = False
@@ -265,7 +265,7 @@ Partial Public Class test
         Try
             Dim objAccReport As Microsoft.Office.Interop.Access.Report
             Dim objAccCtrl As Microsoft.Office.Interop.Access.Control
-            Dim objAccProperty As Microsoft.Office.Interop.Access.Dao.Property
+            Dim objAccProperty As Microsoft.Office.Interop.Access.AccessProperty
             For Each AccObj In acc.CurrentProject.AllReports
                 If AccObj.Name = "Report1" Then
                     acc.DoCmd.OpenReport(AccObj.Name, AcView.acViewDesign)
