@@ -92,8 +92,21 @@ Namespace Microsoft.Office.Interop.Outlook
         End Function
     End Class
 
-    Public Class MailItem
+    ''' <summary>An item of a folder: deleting it takes it out of that folder.</summary>
+    Public MustInherit Class FolderItem
         Private ReadOnly Owner As Items
+
+        Friend Sub New(owner As Items)
+            Me.Owner = owner
+        End Sub
+
+        Public Sub Delete()
+            Owner.L.Remove(Me)
+        End Sub
+    End Class
+
+    Public Class MailItem
+        Inherits FolderItem
         Public Property [To] As String = ""
         Public Property BCC As String = ""
         Public Property Subject As String = ""
@@ -103,36 +116,24 @@ Namespace Microsoft.Office.Interop.Outlook
         Public ReadOnly Property Attachments As New Attachments
 
         Friend Sub New(owner As Items)
-            Me.Owner = owner
-        End Sub
-
-        Public Sub Delete()
-            Owner.L.Remove(Me)
+            MyBase.New(owner)
         End Sub
     End Class
 
     Public Class ContactItem
-        Private ReadOnly Owner As Items
+        Inherits FolderItem
 
         Friend Sub New(owner As Items)
-            Me.Owner = owner
-        End Sub
-
-        Public Sub Delete()
-            Owner.L.Remove(Me)
+            MyBase.New(owner)
         End Sub
     End Class
 
     ''' <summary>A contact group.</summary>
     Public Class DistListItem
-        Private ReadOnly Owner As Items
+        Inherits FolderItem
 
         Friend Sub New(owner As Items)
-            Me.Owner = owner
-        End Sub
-
-        Public Sub Delete()
-            Owner.L.Remove(Me)
+            MyBase.New(owner)
         End Sub
     End Class
 
