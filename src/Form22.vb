@@ -8,12 +8,12 @@ Public Class Form22
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim dbConnection As New OleDbConnection("provider=Microsoft.ACE.OLEDB.12.0;Data Source='c:\q\Book1.xlsx';Extended Properties='Excel 12.0 Xml';")
         ' Excel sheets are queried as tables whose bracketed name ends with a dollar sign.
-        Dim dbComand As New OleDbDataAdapter("select * from [Sheet2$]", dbConnection)
-        dbComand.TableMappings.Add("Table", "Net-informations.com")
+        Dim dbAdapter As New OleDbDataAdapter("select * from [Sheet2$]", dbConnection)
+        dbAdapter.TableMappings.Add("Table", "Net-informations.com")
         Dim dbDataSet As New DataSet()
 
         ' Fill opens the closed connection itself and closes it again afterwards.
-        dbComand.Fill(dbDataSet)
+        dbAdapter.Fill(dbDataSet)
         ' Both upload methods read cells by position, so the sheet's column order decides which
         ' field each value fills.
         DataGridView1.DataSource = dbDataSet.Tables(0)
@@ -30,14 +30,14 @@ Public Class Form22
             TextBox2.Text = DataGridView1.Rows(rowIdx).Cells(2).Value.ToString
             ' Each row is a separate POST; if one throws, the loop stops and earlier rows stay
             ' sent.
-            Dim wifi As New Net.WebClient
-            wifi.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
+            Dim webClient As New Net.WebClient
+            webClient.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
             ' Values are URL-encoded so text containing & or = cannot split fields; a space
             ' becomes + and & becomes %26.
             Dim params As String = String.Format("id_skill={0}&Question_code={1}&Question={2}", System.Web.HttpUtility.UrlEncode(CStr(6)), System.Web.HttpUtility.UrlEncode(TextBox1.Text), System.Web.HttpUtility.UrlEncode(TextBox2.Text))
             ' UrlEncode output is plain ASCII, with non-ASCII text percent-encoded, so ASCII bytes
             ' lose nothing.
-            Dim data As Byte() = wifi.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
+            Dim data As Byte() = webClient.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
             Dim responseString As String = System.Text.Encoding.ASCII.GetString(data)
 
         Next
@@ -58,8 +58,8 @@ Public Class Form22
         For rowIdx As Integer = 0 To DataGridView1.RowCount - 1
             TextBox1.Text = DataGridView1.Rows(rowIdx).Cells(0).Value.ToString
             TextBox2.Text = DataGridView1.Rows(rowIdx).Cells(2).Value.ToString
-            Dim wifi As New Net.WebClient
-            wifi.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
+            Dim webClient As New Net.WebClient
+            webClient.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
 
             ' Column 0 is the question, columns 1 to 4 the options and column 5 the correct
             ' answer.
@@ -67,7 +67,7 @@ Public Class Form22
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(0).Value.ToString), _
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(1).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(2).Value.ToString), _
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(3).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(4).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(5).Value.ToString))
-            Dim data As Byte() = wifi.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
+            Dim data As Byte() = webClient.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
             Dim responseString As String = System.Text.Encoding.ASCII.GetString(data)
             ' From the second row on, a row that fails is named with its error, and the rest go on.
             If Err.Number <> 0 Then MsgBox(rowIdx & ": " & Err.Description)
@@ -105,7 +105,7 @@ Public Class Form22
             strStartPath = New Uri(strStartPath).LocalPath
 
             Dim ConnString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=c:\access\test.accdb"
-            Dim excelconn As New OleDbConnection(ConnString)
+            Dim accessConn As New OleDbConnection(ConnString)
             Dim sqlString As String
             sqlString = "CREATE TABLE Tblstudent ("
             ' Running this twice fails because the table already exists.
@@ -122,41 +122,41 @@ Public Class Form22
 
             Dim xlscmd As New System.Data.SqlClient.SqlCommand()
             Dim cmd As OleDbCommand
-            excelconn.Open()
-            cmd = New OleDbCommand(sqlString, excelconn)
+            accessConn.Open()
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
-            excelconn.Close()
+            accessConn.Close()
 
-            excelconn.Open()
+            accessConn.Open()
 
             ' Sample ids 1 to 5 are primary keys, so repeating these inserts is rejected as
             ' duplicates.
             sqlString = "INSERT INTO Tblstudent (ProposalNumber, FirstName,LastName, Address, PostalCode, average,Phone)" & _
                                        "VALUES (1,'Omid','rahimi','bojnurd','1000000001',19,0) "
-            cmd = New OleDbCommand(sqlString, excelconn)
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
 
             sqlString = "INSERT INTO Tblstudent (ProposalNumber, FirstName,LastName, Address, PostalCode, average,Phone)" & _
                       "VALUES (2,'kaveh','nouri','bojnurd','100000002',18,0) "
-            cmd = New OleDbCommand(sqlString, excelconn)
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
 
             sqlString = "INSERT INTO Tblstudent (ProposalNumber, FirstName,LastName, Address, PostalCode, average,Phone)" & _
                        "VALUES (3,'babak','jafari','bojnurd','10000003',20,0) "
-            cmd = New OleDbCommand(sqlString, excelconn)
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
 
             sqlString = "INSERT INTO Tblstudent (ProposalNumber, FirstName,LastName, Address, PostalCode, average,Phone)" & _
                           "VALUES (4,'farid','kazemi','bojnurd','100000004',18,0) "
-            cmd = New OleDbCommand(sqlString, excelconn)
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
 
             sqlString = "INSERT INTO Tblstudent (ProposalNumber, FirstName,LastName, Address, PostalCode, average,Phone)" & _
                           "VALUES (5,'arash','moradi','bojnurd','100000005',20,0) "
-            cmd = New OleDbCommand(sqlString, excelconn)
+            cmd = New OleDbCommand(sqlString, accessConn)
             cmd.ExecuteNonQuery()
 
-            excelconn.Close()
+            accessConn.Close()
 
         Catch ex As Exception
             ' No transaction is used; rows inserted before a failure remain.

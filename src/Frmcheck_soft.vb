@@ -41,13 +41,13 @@ Public Class Frmcheck_soft
             Chkpower.Checked = True
             regpowerpoint.Close()
         End If
-        Dim regaccesspoint As Microsoft.Win32.RegistryKey
-        regaccesspoint = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("access.application")
-        If regaccesspoint Is Nothing Then
+        Dim regaccess As Microsoft.Win32.RegistryKey
+        regaccess = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("access.application")
+        If regaccess Is Nothing Then
             Chkaccess.Checked = False
         Else
             Chkaccess.Checked = True
-            regaccesspoint.Close()
+            regaccess.Close()
         End If
 
     End Sub
@@ -108,13 +108,13 @@ Public Class Frmcheck_soft
             Chkpower.Checked = True
             regpowerpoint.Close()
         End If
-        Dim regaccesspoint As Microsoft.Win32.RegistryKey
-        regaccesspoint = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("access.application")
-        If regaccesspoint Is Nothing Then
+        Dim regaccess As Microsoft.Win32.RegistryKey
+        regaccess = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey("access.application")
+        If regaccess Is Nothing Then
             Chkaccess.Checked = False
         Else
             Chkaccess.Checked = True
-            regaccesspoint.Close()
+            regaccess.Close()
         End If
 
     End Sub

@@ -14,21 +14,21 @@ Public Class test_log
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
 
-        Dim itest As Integer = 0
+        Dim presentationCount As Integer = 0
         ' On the first click oApp is Nothing, so reading Count throws. That failure, like any
         ' other here, counts as zero.
         Try
-            itest = oApp.Presentations.Count
+            presentationCount = oApp.Presentations.Count
 
-            MsgBox(itest.ToString())
+            MsgBox(presentationCount.ToString())
         Catch ex As Exception
 
-            itest = 0
+            presentationCount = 0
         End Try
 
 
         ' A new application and presentation are created only when the count is zero.
-        If (itest = 0) Then
+        If (presentationCount = 0) Then
 
             oApp = New PowerPoint.Application()
 
