@@ -21,7 +21,7 @@ Public Class Form2
     ''' Sends one practical question per grid row: column 0 as the code, column 2 as the text, with
     ''' skill id 6. The grid has no new-row line, so RowCount is exactly the data rows.
     ''' </summary>
-    Function Record_test_result(ByVal url As String)
+    Function Send_practical_questions(ByVal url As String)
 
         MsgBox(DataGridView1.RowCount - 1)
 
@@ -49,12 +49,12 @@ Public Class Form2
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
 
-        Record_test_result("http://testcenter.example/Test_centers/ins_q.php")
+        Send_practical_questions("http://testcenter.example/Test_centers/ins_q.php")
      
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Record_test_result2("http://testcenter.example/Test_centers/ins_q2.php")
+        Send_theory_questions("http://testcenter.example/Test_centers/ins_q2.php")
 
     End Sub
 
@@ -62,7 +62,7 @@ Public Class Form2
     ''' Theory questions: columns 0 to 5 become the question, four options and the answer, with
     ''' skill id 1.
     ''' </summary>
-    Function Record_test_result2(ByVal url As String)
+    Function Send_theory_questions(ByVal url As String)
 
         MsgBox(DataGridView1.RowCount - 1)
 

@@ -20,7 +20,7 @@ Public Class Form22
 
         dbConnection.Close()
     End Sub
-    Public Function Record_test_result(url As String) As Object
+    Public Function Send_practical_questions(url As String) As Object
         MsgBox(DataGridView1.RowCount - 1)
         ' The grid does not allow user-added rows, so it has no placeholder row and every index up
         ' to RowCount - 1 is data.
@@ -45,14 +45,14 @@ Public Class Form22
     End Function
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Record_test_result("https://exams.example/Test_centers/ins_q.php")
+        Send_practical_questions("https://exams.example/Test_centers/ins_q.php")
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Record_test_result2("https://exams.example/Test_centers/ins_q2.php")
+        Send_theory_questions("https://exams.example/Test_centers/ins_q2.php")
 
     End Sub
-    Public Function Record_test_result2(url As String) As Object
+    Public Function Send_theory_questions(url As String) As Object
         MsgBox(DataGridView1.RowCount - 1)
 
         For rowIdx As Integer = 0 To DataGridView1.RowCount - 1
