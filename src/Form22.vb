@@ -34,7 +34,7 @@ Public Class Form22
             webClient.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
             ' Values are URL-encoded so text containing & or = cannot split fields; a space
             ' becomes + and & becomes %26.
-            Dim params As String = String.Format("id_skill={0}&Question_code={1}&Question={2}", System.Web.HttpUtility.UrlEncode(CStr(6)), System.Web.HttpUtility.UrlEncode(TextBox1.Text), System.Web.HttpUtility.UrlEncode(TextBox2.Text))
+            Dim params As String = String.Format("id_skill={0}&Question_code={1}&Question={2}", System.Web.HttpUtility.UrlEncode("6"), System.Web.HttpUtility.UrlEncode(TextBox1.Text), System.Web.HttpUtility.UrlEncode(TextBox2.Text))
             ' UrlEncode output is plain ASCII, with non-ASCII text percent-encoded, so ASCII bytes
             ' lose nothing.
             Dim data As Byte() = webClient.UploadData(url, "POST", System.Text.Encoding.ASCII.GetBytes(params))
@@ -63,7 +63,7 @@ Public Class Form22
 
             ' Column 0 is the question, columns 1 to 4 the options and column 5 the correct
             ' answer.
-            Dim params As String = String.Format("id_skill={0}&Question={1}&op1={2}&op2={3}&op3={4}&op4={5}&correct_ans={6}", System.Web.HttpUtility.UrlEncode(CStr(1)), _
+            Dim params As String = String.Format("id_skill={0}&Question={1}&op1={2}&op2={3}&op3={4}&op4={5}&correct_ans={6}", System.Web.HttpUtility.UrlEncode("1"), _
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(0).Value.ToString), _
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(1).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(2).Value.ToString), _
                                                  System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(3).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(4).Value.ToString), System.Web.HttpUtility.UrlEncode(DataGridView1.Rows(rowIdx).Cells(5).Value.ToString))

@@ -22,9 +22,9 @@ Public Class Frmexam
         Dim request As WebRequest
         request = WebRequest.Create(url)
         request.Method = "POST"
-        request.Headers.Add("authorization:" + userToken + "")
+        request.Headers.Add("authorization:" + userToken)
 
-        Dim postData As String = "standard=" & standard_id & "&exam=" & exam_id & ""
+        Dim postData As String = "standard=" & standard_id & "&exam=" & exam_id
         Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(postData)
         request.ContentType = "application/x-www-form-urlencoded"
         request.ContentLength = byteArray.Length
@@ -43,14 +43,10 @@ Public Class Frmexam
         response.Close()
 
         DataGridView1.AutoGenerateColumns = False
-        Dim responseText As String
-        responseText = Txtquestion.Text
         Dim trimmedJson As String
-        trimmedJson = responseText.Remove(1, 7)
+        trimmedJson = Txtquestion.Text.Remove(1, 7)
         Txtquestion.Text = trimmedJson
-        Dim questionTable As DataTable
-        questionTable = ConvertJSONToDataTable(trimmedJson)
-        DataGridView1.DataSource = questionTable
+        DataGridView1.DataSource = ConvertJSONToDataTable(trimmedJson)
         Return Nothing
     End Function
     Private Function ConvertJSONToDataTable(ByVal jsonString As String) As DataTable

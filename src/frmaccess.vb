@@ -64,7 +64,7 @@ Public Class frmaccess
                     For Each ctl As Access.Control In frm1.Controls
                         If ctl.Name = "Text0" Then
                             For Each pr As Access.AccessProperty In ctl.Properties
-                                If pr.Name.ToString() = "Visible" Then
+                                If pr.Name = "Visible" Then
 
                                     MsgBox(pr.Value.ToString())
 
