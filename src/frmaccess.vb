@@ -31,7 +31,7 @@ Public Class frmaccess
                 Dim tmpRecordset As DAO.Recordset = db.OpenRecordset(sTSQL)
                 result = tmpRecordset.Fields(SearchField).Type
                 MsgBox(result)
-                If result = 8 Then
+                If result = DAO.DataTypeEnum.dbDate Then
                     MsgBox("ok")
                 Else
                     MsgBox("no")

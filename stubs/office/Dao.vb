@@ -3,6 +3,10 @@ Imports System.Text.RegularExpressions
 
 Namespace Microsoft.Office.Interop.Access.Dao
 
+    Public Enum DataTypeEnum
+        dbDate = 8
+    End Enum
+
     ''' <summary>
     ''' One database file as Access and DAO see it, kept for the whole process and found by its
     ''' path (in any case): its tables, relations and the saved forms and reports. It holds the
