@@ -41,13 +41,10 @@ Partial Public Class test
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible() = True
-        ' In DoCmd.Close, object type 0 is a table and 2 is a form, and save option 1 saves the
-        ' object on close.
-        acc.DoCmd.Close(0, "Tblstudent", 1)
+        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
-            ' Mode 1 opens the form in Design view, so properties such as Caption are read without
-            ' running the form.
-            acc.DoCmd.OpenForm(rel.Name, 1)
+            ' Design view lets properties such as Caption be read without running the form.
+            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
             formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
@@ -65,7 +62,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(2, rel.Name, 1)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
 
     End Sub
@@ -74,15 +71,14 @@ Partial Public Class test
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible() = True
-        acc.DoCmd.Close(0, "Tblstudent", 1)
+        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, 1)
+            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
             formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
-                ' Section 0 is the detail section. RGB puts red in the low byte, so RGB(255, 0, 0)
-                ' is 255.
-                If (acc.Forms("frmstudent").Section(0).BackColor) = RGB(255, 0, 0) Then
+                ' RGB puts red in the low byte, so RGB(255, 0, 0) is 255.
+                If (acc.Forms("frmstudent").Section(Microsoft.Office.Interop.Access.AcSection.acDetail).BackColor) = RGB(255, 0, 0) Then
                     ' A match here adds nothing to rightqu_a.
                     MsgBox("ok")
                 Else
@@ -95,7 +91,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(2, rel.Name, 1)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
 
     End Sub
@@ -104,9 +100,9 @@ Partial Public Class test
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible() = True
-        acc.DoCmd.Close(0, "Tblstudent", 1)
+        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, 1)
+            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
             formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
@@ -123,7 +119,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(2, rel.Name, 1)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
     End Sub
 
@@ -132,9 +128,9 @@ Partial Public Class test
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible() = True
-        acc.DoCmd.Close(0, "Tblstudent", 1)
+        acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, 1)
+            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
             formA = acc.Forms(rel.Name)
             If rel.Name = "frmstudent" Then
@@ -150,7 +146,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(2, rel.Name, 1)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
     End Sub
 
@@ -185,8 +181,8 @@ Partial Public Class test
             .Width = 5760
 
             ''Detail Section Formating
-            .Section(0).Height = 2880
-            .Section(0).BackColor = -2147483633
+            .Section(Microsoft.Office.Interop.Access.AcSection.acDetail).Height = 2880
+            .Section(Microsoft.Office.Interop.Access.AcSection.acDetail).BackColor = -2147483633
 
             .AllowEdits = False     'record
             .AllowDeletions = False 'record
@@ -196,9 +192,8 @@ Partial Public Class test
             .ViewsAllowed = 1      '1 =Form View
 
 
-            ' Save option 1 keeps the new form in the database under the name Access generated for
-            ' it.
-            acc.DoCmd.Close(2, fom.Name, 1)  '***Close then Pass Variable***
+            ' Saving keeps the new form in the database under the name Access generated for it.
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, fom.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)  '***Close then Pass Variable***
             Return funcCreateForm
 
         End With
