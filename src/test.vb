@@ -40,7 +40,7 @@ Partial Public Class test
         ' Every click starts a new Access instance and overwrites the shared acc field.
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
-        If (acc.Visible = False) Then acc.Visible() = True
+        If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
             ' Design view lets properties such as Caption be read without running the form.
@@ -70,7 +70,7 @@ Partial Public Class test
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
-        If (acc.Visible = False) Then acc.Visible() = True
+        If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -99,7 +99,7 @@ Partial Public Class test
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
-        If (acc.Visible = False) Then acc.Visible() = True
+        If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -127,7 +127,7 @@ Partial Public Class test
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
-        If (acc.Visible = False) Then acc.Visible() = True
+        If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         For Each rel In acc.CurrentProject.AllForms
             acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -162,7 +162,7 @@ Partial Public Class test
 
         acc = New Microsoft.Office.Interop.Access.Application()
         acc.OpenCurrentDatabase("c:\access\test.accdb")
-        If (acc.Visible = False) Then acc.Visible() = True
+        If (acc.Visible = False) Then acc.Visible = True
 
         Dim fom As Microsoft.Office.Interop.Access.Form
         fom = acc.CreateForm()
