@@ -264,7 +264,7 @@ Partial Public Class test
                     If i.Name = "Text0" Then
                         For Each p In i.Properties
 
-                            MsgBox(p.Name.ToString() + " = " + p.Value.ToString())
+                            MsgBox(p.Name + " = " + p.Value.ToString())
                         Next p
                     End If
                 Next i

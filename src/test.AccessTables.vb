@@ -227,7 +227,7 @@ Partial Public Class test
                         For Each a4 In cnt13.Properties
                             ' One message box per property of Image2, so this shows every property
                             ' name and value in turn.
-                            MsgBox(a4.Name.ToString + " " + a4.Value.ToString)
+                            MsgBox(a4.Name + " " + a4.Value.ToString)
 
                         Next
 

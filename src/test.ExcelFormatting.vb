@@ -274,7 +274,7 @@ Partial Public Class test
                     For Each objAccCtrl In objAccReport.Controls
                         If objAccCtrl.name = "LastName" Or objAccCtrl.name = "lastname" Then
                             For Each objAccProperty In objAccCtrl.Properties
-                                If objAccProperty.Name.ToString() = "ControlSource" Then
+                                If objAccProperty.Name = "ControlSource" Then
                                     If objAccProperty.Value.ToString() = Ctrl_to_check Then
                                         MsgBox(objAccProperty.Value.ToString())
                                         MsgBox("ok")

@@ -143,8 +143,8 @@ Partial Public Class test
     End Sub
 
     Private Sub Button31_Click(sender As Object, e As EventArgs) Handles Button31.Click
-        MsgBox(shXL.PageSetup.CenterHeader.ToString)
-        MsgBox(shXL.PageSetup.LeftFooter.ToString)
+        MsgBox(shXL.PageSetup.CenterHeader)
+        MsgBox(shXL.PageSetup.LeftFooter)
 
     End Sub
 
