@@ -42,12 +42,12 @@ Partial Public Class test
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
-        For Each rel In acc.CurrentProject.AllForms
+        For Each formObject In acc.CurrentProject.AllForms
             ' Design view lets properties such as Caption be read without running the form.
-            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
+            acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms(rel.Name)
-            If rel.Name = "frmstudent" Then
+            formA = acc.Forms(formObject.Name)
+            If formObject.Name = "frmstudent" Then
                 If acc.Forms("frmstudent").Caption = "ali" Then
                     rightqu_a += 1
                     MsgBox("ok")
@@ -62,7 +62,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, formObject.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
 
     End Sub
@@ -72,11 +72,11 @@ Partial Public Class test
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
-        For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
+        For Each formObject In acc.CurrentProject.AllForms
+            acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms(rel.Name)
-            If rel.Name = "frmstudent" Then
+            formA = acc.Forms(formObject.Name)
+            If formObject.Name = "frmstudent" Then
                 ' RGB puts red in the low byte, so RGB(255, 0, 0) is 255.
                 If (acc.Forms("frmstudent").Section(Microsoft.Office.Interop.Access.AcSection.acDetail).BackColor) = RGB(255, 0, 0) Then
                     ' A match here adds nothing to rightqu_a.
@@ -91,7 +91,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, formObject.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
 
     End Sub
@@ -101,11 +101,11 @@ Partial Public Class test
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
-        For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
+        For Each formObject In acc.CurrentProject.AllForms
+            acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms(rel.Name)
-            If rel.Name = "frmstudent" Then
+            formA = acc.Forms(formObject.Name)
+            If formObject.Name = "frmstudent" Then
                 ' Neither result changes the counters here. Only another form in the database
                 ' counts as wrong.
                 If acc.Forms("frmstudent").NavigationButtons = False Then
@@ -119,7 +119,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, formObject.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
     End Sub
 
@@ -129,11 +129,11 @@ Partial Public Class test
         acc.OpenCurrentDatabase("c:\access\test.accdb")
         If (acc.Visible = False) Then acc.Visible = True
         acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
-        For Each rel In acc.CurrentProject.AllForms
-            acc.DoCmd.OpenForm(rel.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
+        For Each formObject In acc.CurrentProject.AllForms
+            acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
             Dim formA As Microsoft.Office.Interop.Access.Form
-            formA = acc.Forms(rel.Name)
-            If rel.Name = "frmstudent" Then
+            formA = acc.Forms(formObject.Name)
+            If formObject.Name = "frmstudent" Then
                 ' As in Button3, neither result changes the counters.
                 If acc.Forms("frmstudent").CloseButton = False Then
                     MsgBox("ok")
@@ -146,7 +146,7 @@ Partial Public Class test
                 Exit For
             End If
             formA = Nothing
-            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, rel.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
+            acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acForm, formObject.Name, Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
         Next
     End Sub
 
