@@ -105,8 +105,8 @@ Partial Public Class test
         Dim colum As Microsoft.Office.Interop.Access.Dao.Field
         ' Locals start as False, so any column that is missing or has another type leaves its flag
         ' False.
-        Dim issue1, issue2, issue3, issue4, issue5, id_num, Invoice_number_num, Customer_num, Sum_invoices_num As Boolean
-        issue1 = False : issue2 = False : issue3 = False : issue4 = False
+        Dim id_found, Invoice_number_found, Customer_found, Sum_invoices_found, issue5, id_num, Invoice_number_num, Customer_num, Sum_invoices_num As Boolean
+        id_found = False : Invoice_number_found = False : Customer_found = False : Sum_invoices_found = False
         If tableExists("Tbl_order") Then
             MsgBox("ok")
             acc.DoCmd.OpenTable(TableName:="Tbl_order", View:=Microsoft.Office.Interop.Access.AcView.acViewNormal, DataMode:=Microsoft.Office.Interop.Access.AcOpenDataMode.acEdit)
@@ -118,19 +118,19 @@ Partial Public Class test
             ' checked below.
             For Each colum In tableDef.Fields
                 If colum.Name = id.Trim Then
-                    issue1 = True
+                    id_found = True
                 ElseIf colum.Name = Invoice_number.Trim Then
-                    issue2 = True
+                    Invoice_number_found = True
                 ElseIf colum.Name = Customer.Trim Then
-                    issue3 = True
+                    Customer_found = True
                 ElseIf colum.Name = Sum_invoices.Trim Then
-                    issue4 = True
+                    Sum_invoices_found = True
                 End If
             Next
 
             ' The other three type checks sit inside this block, so without an id column none of
             ' the type flags can be set and the final message is not shown.
-            If issue1 = True Then
+            If id_found = True Then
                 Sql = "SELECT [" & id.Trim & "] FROM [" & tab & "];"
 
                 rs = db.OpenRecordset(Sql)
@@ -144,7 +144,7 @@ Partial Public Class test
                     id_num = True
                 End If
 
-                If issue2 = True Then
+                If Invoice_number_found = True Then
                     Sql = "SELECT [" & Invoice_number.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Invoice_number).Type
@@ -155,7 +155,7 @@ Partial Public Class test
                     End If
                 End If
 
-                If issue3 = True Then
+                If Customer_found = True Then
                     Sql = "SELECT [" & Customer.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Customer).Type
@@ -166,7 +166,7 @@ Partial Public Class test
                     End If
                 End If
 
-                If issue4 = True Then
+                If Sum_invoices_found = True Then
                     Sql = "SELECT [" & Sum_invoices.Trim & "] FROM [" & tab & "];"
                     rs = db.OpenRecordset(Sql)
                     Sl = rs.Fields(Sum_invoices).Type
