@@ -323,7 +323,7 @@ Partial Public Class test
         Dim fr As Microsoft.Office.Interop.Access.Form
         Dim i As Microsoft.Office.Interop.Access.Control
         Dim p As Microsoft.Office.Interop.Access.AccessProperty
-        Dim str As Boolean = False
+        Dim isCommandButton As Boolean = False
         For Each f In acc.CurrentProject.AllForms
             If f.Name = "Form1" Then
                 acc.DoCmd.OpenForm(f.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign)
@@ -336,10 +336,10 @@ Partial Public Class test
                                 ' Once set, the flag is never cleared, so OnClickEmMacro is read
                                 ' only when ControlType comes before it in the property order.
                                 If p.Value.ToString() = "104" Then
-                                    str = True
+                                    isCommandButton = True
                                 End If
                             End If
-                            If str = True Then
+                            If isCommandButton = True Then
                                 If p.Name = "OnClickEmMacro" Then
 
                                     RichTextBox1.Text = p.Value.ToString()

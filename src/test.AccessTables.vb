@@ -12,9 +12,9 @@ Partial Public Class test
         Dim str5 As String
         Dim cnt13 As Microsoft.Office.Interop.Access.Control
         Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
-        Dim problem1 As Boolean = False
-        Dim problem2 As Boolean = False
-        Dim problem3 As Boolean = False
+        Dim isComboBox As Boolean = False
+        Dim rowSourceMatches As Boolean = False
+        Dim isValueList As Boolean = False
 
         For Each frm1 In acc.CurrentProject.AllForms
 
@@ -35,26 +35,26 @@ Partial Public Class test
                         For Each a4 In cnt13.Properties
                             If a4.Name = "ControlType" Then
                                 If a4.Value.ToString = "111" Then
-                                    problem1 = True
+                                    isComboBox = True
 
                                 End If
                             End If
 
-                            If problem1 = True Then
+                            If isComboBox = True Then
                                 If a4.Name = "RowSource" Then
                                     ' The expected row source is whatever is typed into TextBox3
                                     ' when the button is clicked.
                                     If a4.Value = TextBox3.Text Then
-                                        problem2 = True
+                                        rowSourceMatches = True
 
                                     End If
                                 End If
                             End If
 
-                            If problem2 = True Then
+                            If rowSourceMatches = True Then
                                 If a4.Name = "RowSourceType" Then
                                     If a4.Value = "Value List" Then
-                                        problem3 = True
+                                        isValueList = True
                                     End If
                                 End If
                             End If
@@ -67,7 +67,7 @@ Partial Public Class test
 
         Next
 
-        If problem1 = True And problem2 = True And problem3 = True Then
+        If isComboBox = True And rowSourceMatches = True And isValueList = True Then
             MsgBox("ok")
 
         Else
@@ -271,37 +271,37 @@ Partial Public Class test
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
 
 
-        Dim label0 As Microsoft.Office.Interop.Access.Report
+        Dim rpt As Microsoft.Office.Interop.Access.Report
         Dim cnt13 As Microsoft.Office.Interop.Access.Control
         Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
-        Dim problem1 As Boolean = False
-        Dim problem2 As Boolean = False
-        Dim problem3 As Boolean = False
+        Dim isTextBox As Boolean = False
+        Dim controlSourceMatches As Boolean = False
+        Dim inPageHeader As Boolean = False
 
         For Each re In acc.CurrentProject.AllReports
 
             If re.Name = "Report1" Then
                 acc.DoCmd.OpenReport(re.Name, Microsoft.Office.Interop.Access.AcView.acViewDesign)
 
-                label0 = acc.Reports("Report1")
+                rpt = acc.Reports("Report1")
 
                 Dim str5 = "LastName"
 
-                For Each cnt13 In label0.Controls
+                For Each cnt13 In rpt.Controls
                     If cnt13.Name = "Txtpg_num" Or cnt13.Name = "txtpg_num" Then
 
                         For Each a4 In cnt13.Properties
                             If a4.Name = "ControlType" Then
                                 If a4.Value.ToString = "109" Then
-                                    problem1 = True
+                                    isTextBox = True
 
                                 End If
                             End If
 
-                            If problem1 = True Then
+                            If isTextBox = True Then
                                 If a4.Name = "ControlSource" Then
                                     If a4.Value.ToString = txtPage_num.Text Then
-                                        problem2 = True
+                                        controlSourceMatches = True
 
                                     End If
                                 End If
@@ -309,10 +309,10 @@ Partial Public Class test
 
                             ' Exit For leaves the property loop once all three checks have
                             ' matched.
-                            If problem2 = True Then
+                            If controlSourceMatches = True Then
                                 If a4.Name = "Section" Then
                                     If a4.Value.ToString = "3" Then
-                                        problem3 = True
+                                        inPageHeader = True
                                         Exit For
                                     End If
                                 End If
@@ -330,10 +330,10 @@ Partial Public Class test
         Next
         ' Each flag is shown on its own before the overall result, so a failure can be traced to
         ' the step that did not match.
-        MsgBox(problem1)
-        MsgBox(problem2)
-        MsgBox(problem3)
-        If problem1 = True And problem2 = True And problem3 = True Then
+        MsgBox(isTextBox)
+        MsgBox(controlSourceMatches)
+        MsgBox(inPageHeader)
+        If isTextBox = True And controlSourceMatches = True And inPageHeader = True Then
             MsgBox("ok")
 
         Else
