@@ -443,8 +443,8 @@ Partial Public Class test
         Dim where As String
         Dim tbstudent2 As DAO.TableDef
         Dim colum As Microsoft.Office.Interop.Access.Dao.Field
-        Dim iiiii As Boolean
-        Dim ii As Integer
+        Dim averageFound As Boolean
+        Dim fieldPosition As Integer
 
         Try
             acc.DoCmd.Close(Microsoft.Office.Interop.Access.AcObjectType.acTable, "Tblstudent", Microsoft.Office.Interop.Access.AcCloseSave.acSaveYes)
@@ -461,21 +461,21 @@ Partial Public Class test
 
                 db = dbe.OpenDatabase(("c:\access\test.accdb"))
                 tbstudent2 = db.TableDefs("Tblstudent")
-                iiiii = False
-                ii = 0
+                averageFound = False
+                fieldPosition = 0
 
                 For Each colum In tbstudent2.Fields
-                    ' ii counts fields up to and including the match. With fields id, average, ii
-                    ' is 2 and the check passes; with id, name, average, ii is 3 and it fails.
-                    ii = ii + 1
+                    ' fieldPosition counts fields up to and including the match. With fields id, average,
+                    ' fieldPosition is 2 and the check passes; with id, name, average, it is 3 and it fails.
+                    fieldPosition = fieldPosition + 1
                     If colum.Name = average24.Trim Then
-                        iiiii = True
+                        averageFound = True
                         Exit For
 
                     End If
                 Next
 
-                If iiiii = True And ii = 2 Then
+                If averageFound = True And fieldPosition = 2 Then
                     MsgBox("ok")
 
                 Else
