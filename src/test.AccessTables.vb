@@ -10,8 +10,8 @@ Partial Public Class test
 
         Dim acf As Microsoft.Office.Interop.Access.Form
         Dim str5 As String
-        Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
+        Dim ctl As Microsoft.Office.Interop.Access.Control
+        Dim prop As Microsoft.Office.Interop.Access.AccessProperty
         Dim isComboBox As Boolean = False
         Dim rowSourceMatches As Boolean = False
         Dim isValueList As Boolean = False
@@ -26,25 +26,25 @@ Partial Public Class test
 
                 str5 = "LastName"
 
-                For Each cnt13 In acf.Controls
-                    If cnt13.Name = "Cmbgender" Or cnt13.Name = "cmbgender" Then
+                For Each ctl In acf.Controls
+                    If ctl.Name = "Cmbgender" Or ctl.Name = "cmbgender" Then
 
                         ' Each later check only counts once the earlier flag is already set, so
                         ' the result depends on ControlType coming before RowSource and RowSource
                         ' before RowSourceType in this collection.
-                        For Each a4 In cnt13.Properties
-                            If a4.Name = "ControlType" Then
-                                If a4.Value.ToString = "111" Then
+                        For Each prop In ctl.Properties
+                            If prop.Name = "ControlType" Then
+                                If prop.Value.ToString = "111" Then
                                     isComboBox = True
 
                                 End If
                             End If
 
                             If isComboBox = True Then
-                                If a4.Name = "RowSource" Then
+                                If prop.Name = "RowSource" Then
                                     ' The expected row source is whatever is typed into TextBox3
                                     ' when the button is clicked.
-                                    If a4.Value = TextBox3.Text Then
+                                    If prop.Value = TextBox3.Text Then
                                         rowSourceMatches = True
 
                                     End If
@@ -52,8 +52,8 @@ Partial Public Class test
                             End If
 
                             If rowSourceMatches = True Then
-                                If a4.Name = "RowSourceType" Then
-                                    If a4.Value = "Value List" Then
+                                If prop.Name = "RowSourceType" Then
+                                    If prop.Value = "Value List" Then
                                         isValueList = True
                                     End If
                                 End If
@@ -201,8 +201,8 @@ Partial Public Class test
 
         Dim acf As Microsoft.Office.Interop.Access.Form
         Dim str5 As String
-        Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
+        Dim ctl As Microsoft.Office.Interop.Access.Control
+        Dim prop As Microsoft.Office.Interop.Access.AccessProperty
 
         Dim problem1 As Boolean = False
 
@@ -222,12 +222,12 @@ Partial Public Class test
                 Dim problem4 As Boolean = False
                 str5 = "LastName"
 
-                For Each cnt13 In acf.Controls
-                    If cnt13.Name = "Image2" Or cnt13.Name = "Image2" Then
-                        For Each a4 In cnt13.Properties
+                For Each ctl In acf.Controls
+                    If ctl.Name = "Image2" Or ctl.Name = "Image2" Then
+                        For Each prop In ctl.Properties
                             ' One message box per property of Image2, so this shows every property
                             ' name and value in turn.
-                            MsgBox(a4.Name + " " + a4.Value.ToString)
+                            MsgBox(prop.Name + " " + prop.Value.ToString)
 
                         Next
 
@@ -272,8 +272,8 @@ Partial Public Class test
 
 
         Dim rpt As Microsoft.Office.Interop.Access.Report
-        Dim cnt13 As Microsoft.Office.Interop.Access.Control
-        Dim a4 As Microsoft.Office.Interop.Access.AccessProperty
+        Dim ctl As Microsoft.Office.Interop.Access.Control
+        Dim prop As Microsoft.Office.Interop.Access.AccessProperty
         Dim isTextBox As Boolean = False
         Dim controlSourceMatches As Boolean = False
         Dim inPageHeader As Boolean = False
@@ -287,20 +287,20 @@ Partial Public Class test
 
                 Dim str5 = "LastName"
 
-                For Each cnt13 In rpt.Controls
-                    If cnt13.Name = "Txtpg_num" Or cnt13.Name = "txtpg_num" Then
+                For Each ctl In rpt.Controls
+                    If ctl.Name = "Txtpg_num" Or ctl.Name = "txtpg_num" Then
 
-                        For Each a4 In cnt13.Properties
-                            If a4.Name = "ControlType" Then
-                                If a4.Value.ToString = "109" Then
+                        For Each prop In ctl.Properties
+                            If prop.Name = "ControlType" Then
+                                If prop.Value.ToString = "109" Then
                                     isTextBox = True
 
                                 End If
                             End If
 
                             If isTextBox = True Then
-                                If a4.Name = "ControlSource" Then
-                                    If a4.Value.ToString = txtPage_num.Text Then
+                                If prop.Name = "ControlSource" Then
+                                    If prop.Value.ToString = txtPage_num.Text Then
                                         controlSourceMatches = True
 
                                     End If
@@ -310,8 +310,8 @@ Partial Public Class test
                             ' Exit For leaves the property loop once all three checks have
                             ' matched.
                             If controlSourceMatches = True Then
-                                If a4.Name = "Section" Then
-                                    If a4.Value.ToString = "3" Then
+                                If prop.Name = "Section" Then
+                                    If prop.Value.ToString = "3" Then
                                         inPageHeader = True
                                         Exit For
                                     End If
