@@ -16,10 +16,10 @@ Partial Public Class test
         Dim rowSourceMatches As Boolean = False
         Dim isValueList As Boolean = False
 
-        For Each frm1 In acc.CurrentProject.AllForms
+        For Each formObject In acc.CurrentProject.AllForms
 
-            If frm1.Name = "Form1" Then
-                acc.DoCmd.OpenForm(frm1.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign, , ,
+            If formObject.Name = "Form1" Then
+                acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign, , ,
                    Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
 
                 acf = acc.Forms("Form1")
@@ -206,10 +206,10 @@ Partial Public Class test
 
         Dim problem1 As Boolean = False
 
-        For Each frm1 In acc.CurrentProject.AllForms
+        For Each formObject In acc.CurrentProject.AllForms
 
-            If frm1.Name = "Form1" Then
-                acc.DoCmd.OpenForm(frm1.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign, , ,
+            If formObject.Name = "Form1" Then
+                acc.DoCmd.OpenForm(formObject.Name, Microsoft.Office.Interop.Access.AcFormView.acDesign, , ,
                    Microsoft.Office.Interop.Access.AcFormOpenDataMode.acFormPropertySettings)
                 acf = acc.Forms("Form1")
 
@@ -246,11 +246,11 @@ Partial Public Class test
 #Region "check_report"
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
 
-        For Each report18 In acc.CurrentProject.AllReports
+        For Each reportObject In acc.CurrentProject.AllReports
 
             ' Exit For below stops at Report1, so only Report1 is opened here.
-            If report18.Name <> "Report1" Then Continue For
-            acc.DoCmd.OpenReport(report18.Name, Microsoft.Office.Interop.Access.AcView.acViewDesign)
+            If reportObject.Name <> "Report1" Then Continue For
+            acc.DoCmd.OpenReport(reportObject.Name, Microsoft.Office.Interop.Access.AcView.acViewDesign)
             MsgBox(acc.Reports("Report1").Controls(4).BackColor)
 
             ' Controls(4) is picked by position, so adding or reordering controls in Report1
