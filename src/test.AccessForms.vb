@@ -1,4 +1,3 @@
-Imports ALE = Microsoft.Office.Interop.Access.Dao
 Imports System.Data.DataTable
 Imports System.Windows.Forms
 Imports Microsoft.Office.Interop
