@@ -64,7 +64,6 @@ Partial Public Class Frmaz_amali
                 tr_ans += 1
             End If
         Next
-        score = 0
         ' Each correct answer is worth 100 divided by the question count: with 20 questions and 17
         ' rows marked 1, the score is 5 * 17 = 85.
         score = 100 / Val(Txtall_question.Text)

@@ -28,8 +28,7 @@ Partial Public Class Frmaz_amali
         Me.Dispose()
     End Sub
     Private Sub close_app()
-        Dim i = Txtdares.Text
-        Select Case i
+        Select Case Txtdares.Text
             Case "2"
                 Try
                     WordApp.DisplayAlerts = Word.WdAlertLevel.wdAlertsNone
@@ -244,11 +243,7 @@ Partial Public Class Frmaz_amali
         sec = 59
         Timer1.Enabled = True
         Label11.Text = "0%"
-        Dim t As Integer = 0
-        t = Convert.ToInt32(Txttime_test.Text)
-        Dim total_time_mili_seconds As Long = 0L
-        total_time_mili_seconds = t * 60000
-        TextBox1.Text = ""
+        Dim total_time_mili_seconds As Long = Convert.ToInt32(Txttime_test.Text) * 60000
         TextBox1.Text = total_time_mili_seconds
         Timer2.Enabled = True
 
@@ -301,7 +296,6 @@ Partial Public Class Frmaz_amali
             'تعیین شماره سوال که پاسخ کاربر ندارد
             Dim i As Integer = 0
             Dim findnot_null As Boolean = False
-            i = 0
             For i = 0 To DataGridView1.Rows.Count - 1
                 If DataGridView1.Rows(i).Cells(6).Value = 0 Then
                     Txtmatnques.Text = DataGridView1.Rows(i).Cells(2).Value
@@ -324,11 +318,7 @@ Partial Public Class Frmaz_amali
             sec = 59
             Timer1.Enabled = True
             Label11.Text = "0%"
-            Dim h As Integer = 0
-            h = Convert.ToInt32(Txttime_test.Text)
-            Dim total_h As Long = 0L
-            total_h = h * 60000
-            TextBox1.Text = ""
+            Dim total_h As Long = Convert.ToInt32(Txttime_test.Text) * 60000
             TextBox1.Text = total_h
             Timer2.Enabled = True
 
