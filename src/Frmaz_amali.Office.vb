@@ -110,14 +110,12 @@ Partial Public Class Frmaz_amali
             ' Each block makes its own Outlook.Application instead of using the fields set in
             ' select_dares. Outlook runs a single instance, so these attach to it.
             Dim otkApp As New Microsoft.Office.Interop.Outlook.Application
-            Dim strFilter As String = "IPM.Note"
 
             Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace = otkApp.GetNamespace("MAPI")
             Dim otkFolderInbox As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderDrafts)
             Dim colMsgs As Microsoft.Office.Interop.Outlook.Items = otkFolderInbox.Items
             Dim otkMailItem As Microsoft.Office.Interop.Outlook.MailItem
             Dim lngCount As Integer
-            Dim Result As Boolean = False
             ' Walks from Count down to 1 because Outlook collections are 1-based and each Delete
             ' shifts the later items down; counting up would skip every other item.
             For lngCount = colMsgs.Count To 1 Step -1
@@ -135,7 +133,6 @@ Partial Public Class Frmaz_amali
             Dim otkFolderInbox As Microsoft.Office.Interop.Outlook.MAPIFolder = otkApp1.GetNamespace("mapi").GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
 
 
-            Dim Result As Boolean = False
             For lngCount1 = otkFolderInbox.Items.Count To 1 Step -1
                 Dim otkMailItem1 As Object = otkFolderInbox.Items.Item(lngCount1)
                 otkMailItem1.Delete()
@@ -145,7 +142,6 @@ Partial Public Class Frmaz_amali
 
         End Try
         Try
-            Dim Result As Boolean = False
             Dim otkApp As New Microsoft.Office.Interop.Outlook.Application
             Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace = otkApp.GetNamespace("MAPI")
             Dim otkOutFolder As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderInbox)
