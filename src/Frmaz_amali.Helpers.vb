@@ -322,7 +322,7 @@ Partial Public Class Frmaz_amali
         End If
         t += 1000
         Me.Pg1.Value += 1000
-        Me.Label11.Text = Int(Pg1.Value * 100 / Val(TextBox1.Text)).ToString & "%".ToString
+        Me.Label11.Text = Int(Pg1.Value * 100 / Val(TextBox1.Text)).ToString & "%"
     End Sub
 
     Private Sub Btnminimize_Click(sender As System.Object, e As System.EventArgs) Handles Btnminimize.Click

@@ -23,7 +23,7 @@ Partial Public Class Frmaz_amali
                 End If
             Else
                 ' Advances only while below the last row index, so the final question stays shown.
-                If Val(Txtquestion_number.Text) < Val(DataGridView1.RowCount - 1) Then
+                If Val(Txtquestion_number.Text) < DataGridView1.RowCount - 1 Then
                     Txtquestion_number.Text = Val(Txtquestion_number.Text) + 1
                     Txtmatnques.Text = DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(2).Value
                     txtnum.Text = DataGridView1.Rows(Val(Txtquestion_number.Text)).Cells(1).Value

@@ -12,7 +12,7 @@ Partial Public Class Frmaz_amali
         Check_review.Enabled = False
         ' This lets the index equal the last row, RowCount - 1, so the advance below needs the
         ' stricter test.
-        If Val(Txtquestion_number_reviw.Text) <= Val(Grid_review_q.RowCount - 1) Then
+        If Val(Txtquestion_number_reviw.Text) <= Grid_review_q.RowCount - 1 Then
             exit_test = False
             ' When column 3 of the current question's row is 0, the current review row is shown
             ' again without advancing. Only otherwise does the index move on.
@@ -21,7 +21,7 @@ Partial Public Class Frmaz_amali
                 Txtnum_question.Text = Grid_review_q.Rows(Val(Txtquestion_number_reviw.Text)).Cells(1).Value
                 Call check_ans()
             Else
-                If Val(Txtquestion_number_reviw.Text) < Val(Grid_review_q.RowCount - 1) Then
+                If Val(Txtquestion_number_reviw.Text) < Grid_review_q.RowCount - 1 Then
                     Txtquestion_number_reviw.Text = Val(Txtquestion_number_reviw.Text) + 1
                     Txtquestion_number.Text = Grid_review_q.Rows(Val(Txtquestion_number_reviw.Text)).Cells(0).Value
                     ' Txtquestion_number must be set first, because it selects the DataGridView1

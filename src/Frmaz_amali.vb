@@ -187,7 +187,7 @@ Partial Public Class Frmaz_amali
         ' Set the Method property of the request to POST.
         request.Method = "POST"
         ' Create POST data and convert it to a byte array.
-        Dim postData As String = "id_skill=" & id_skill & "&Num_questions=" & Num_questions & "&Question_level=" & Question_level & ""
+        Dim postData As String = "id_skill=" & id_skill & "&Num_questions=" & Num_questions & "&Question_level=" & Question_level
         Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
         ' Set the ContentType property of the WebRequest.
         request.ContentType = "application/x-www-form-urlencoded"
@@ -262,7 +262,7 @@ Partial Public Class Frmaz_amali
             ' Set the Method property of the request to POST.
             request.Method = "POST"
             ' Create POST data and convert it to a byte array.
-            Dim postData As String = "id_test=" & id_test & "&id_skill=" & id_skill & "&Num_questions=" & Num_questions & "&Question_level=" & Question_level & ""
+            Dim postData As String = "id_test=" & id_test & "&id_skill=" & id_skill & "&Num_questions=" & Num_questions & "&Question_level=" & Question_level
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
             ' Set the ContentType property of the WebRequest.
             request.ContentType = "application/x-www-form-urlencoded"
@@ -349,9 +349,9 @@ Partial Public Class Frmaz_amali
             Dim request As WebRequest = WebRequest.Create(url)
             ' Set the Method property of the request to POST.
             request.Method = "POST"
-            request.Headers.Add("authorization:" & userToken & "")
+            request.Headers.Add("authorization:" & userToken)
             ' Create POST data and convert it to a byte array.
-            Dim postData As String = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&standard=" & standard & ""
+            Dim postData As String = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&standard=" & standard
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
             ' Set the ContentType property of the WebRequest.
             request.ContentType = "application/x-www-form-urlencoded"
@@ -410,9 +410,9 @@ Partial Public Class Frmaz_amali
             Dim request As WebRequest = WebRequest.Create(url)
             ' Set the Method property of the request to POST.
             request.Method = "POST"
-            request.Headers.Add("authorization:" & userToken & "")
+            request.Headers.Add("authorization:" & userToken)
             ' Create POST data and convert it to a byte array.
-            Dim postData As String = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & score & "&ExamStartToken=" & ExamStartToken & ""
+            Dim postData As String = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & score & "&ExamStartToken=" & ExamStartToken
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
             ' Set the ContentType property of the WebRequest.
             request.ContentType = "application/x-www-form-urlencoded"
