@@ -6,6 +6,10 @@ Namespace Microsoft.Office.Core
         msoTrue = -1
     End Enum
 
+    Public Enum MsoPresetTextEffect
+        msoTextEffect1 = 0
+    End Enum
+
     ''' <summary>
     ''' The stand-in's collections: a list read by number from Base (1 in Office, 0 in Access and
     ''' DAO) or by the Name of an item.

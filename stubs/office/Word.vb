@@ -39,6 +39,10 @@ Namespace Microsoft.Office.Interop.Word
         wdColorRed = 255
     End Enum
 
+    Public Enum WdCellVerticalAlignment
+        wdCellAlignVerticalCenter = 1
+    End Enum
+
     <ProgId("Word.Application")>
     Public Class Application
         Public Property Visible As Boolean
