@@ -130,8 +130,8 @@ Partial Public Class Frmaz_amali
             .RecordSelectors = False
             .ScrollBars = 0
             .Width = 5760
-            .Section(0).Height = 2880
-            .Section(0).BackColor = -2147483633
+            .Section(Access.AcSection.acDetail).Height = 2880
+            .Section(Access.AcSection.acDetail).BackColor = -2147483633
             .AllowEdits = False
             .AllowDeletions = False
             .AllowAdditions = False
@@ -317,7 +317,7 @@ Partial Public Class Frmaz_amali
     Private Sub Timer2_Tick(sender As System.Object, e As System.EventArgs) Handles Timer2.Tick
         Static t As Integer
         If t = Val(TextBox1.Text) Then
-            Timer2.Enabled = 0
+            Timer2.Enabled = False
             Exit Sub
         End If
         t += 1000

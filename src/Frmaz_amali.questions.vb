@@ -115,8 +115,7 @@ Partial Public Class Frmaz_amali
                         Return .OutsideLineStyle = Word.WdLineStyle.wdLineStyleDouble AndAlso .OutsideLineWidth = Word.WdLineWidth.wdLineWidth300pt AndAlso .InsideColor = Word.WdColor.wdColorRed
                     End With
                 Case "204" : Return Math.Abs(WordApp.ActiveDocument.PageSetup.FooterDistance - 70.85) < 0.05
-                ' 1: centred vertically.
-                Case "205" : Return WordApp.ActiveDocument.Tables(1).Rows(1).Cells(1).VerticalAlignment = 1
+                Case "205" : Return WordApp.ActiveDocument.Tables(1).Rows(1).Cells(1).VerticalAlignment = Word.WdCellVerticalAlignment.wdCellAlignVerticalCenter
                 Case "301" : Return xl_formula("H2", "12.8", "=ROUND(H1,1)")
                 Case "302" : Return xl_formula("E2", "5", "=SQRT(25)")
                 Case "303" : Return xl_formula("H20", "10", "=SUM(J5,G7,K10,H13)")

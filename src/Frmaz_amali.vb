@@ -510,8 +510,8 @@ Partial Public Class Frmaz_amali
                     aShape1 = .AddTextEffect(
                      Text:="آزمون ساز هنرجو",
                      FontName:="Rockwell Extra Bold",
-                     PresetTextEffect:=0, FontSize:=90, FontBold:=-1,
-                     FontItalic:=0, Left:=0, Top:=0)
+                     PresetTextEffect:=Microsoft.Office.Core.MsoPresetTextEffect.msoTextEffect1, FontSize:=90, FontBold:=Microsoft.Office.Core.MsoTriState.msoTrue,
+                     FontItalic:=Microsoft.Office.Core.MsoTriState.msoFalse, Left:=0, Top:=0)
 
                 End With
                 With aShape1
