@@ -22,7 +22,7 @@ Partial Public Class Frmaz_amali
     Dim acc As Microsoft.Office.Interop.Access.Application
     Dim otkApp As Microsoft.Office.Interop.Outlook.Application
     Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace
-    Dim otkInboxFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
+    Dim otkDraftsFolder As Microsoft.Office.Interop.Outlook.MAPIFolder
     Dim otkMailItems As Microsoft.Office.Interop.Outlook.Items
     Dim otkMessage As Microsoft.Office.Interop.Outlook.MailItem
     Dim dbe As Microsoft.Office.Interop.Access.Dao.DBEngine
@@ -90,8 +90,8 @@ Partial Public Class Frmaz_amali
                 Case "5"
                     otkApp = New Microsoft.Office.Interop.Outlook.Application
                     otkNameSpace = otkApp.GetNamespace("MAPI")
-                    otkInboxFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderDrafts)
-                    otkMailItems = otkInboxFolder.Items
+                    otkDraftsFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderDrafts)
+                    otkMailItems = otkDraftsFolder.Items
                     del_outlook()
             End Select
         Catch ex As Exception
@@ -112,8 +112,8 @@ Partial Public Class Frmaz_amali
             Dim otkApp As New Microsoft.Office.Interop.Outlook.Application
 
             Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace = otkApp.GetNamespace("MAPI")
-            Dim otkFolderInbox As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderDrafts)
-            Dim colMsgs As Microsoft.Office.Interop.Outlook.Items = otkFolderInbox.Items
+            Dim otkFolderDrafts As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderDrafts)
+            Dim colMsgs As Microsoft.Office.Interop.Outlook.Items = otkFolderDrafts.Items
             Dim otkMailItem As Microsoft.Office.Interop.Outlook.MailItem
             Dim lngCount As Integer
             ' Walks from Count down to 1 because Outlook collections are 1-based and each Delete
@@ -129,27 +129,27 @@ Partial Public Class Frmaz_amali
         End Try
         Try
 
-            Dim otkApp1 As New Microsoft.Office.Interop.Outlook.Application
-            Dim otkFolderInbox As Microsoft.Office.Interop.Outlook.MAPIFolder = otkApp1.GetNamespace("mapi").GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
+            Dim otkApp As New Microsoft.Office.Interop.Outlook.Application
+            Dim otkFolderContacts As Microsoft.Office.Interop.Outlook.MAPIFolder = otkApp.GetNamespace("mapi").GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderContacts)
 
 
-            For lngCount1 = otkFolderInbox.Items.Count To 1 Step -1
-                Dim otkMailItem1 As Object = otkFolderInbox.Items.Item(lngCount1)
-                otkMailItem1.Delete()
+            For lngCount = otkFolderContacts.Items.Count To 1 Step -1
+                Dim otkContactItem As Object = otkFolderContacts.Items.Item(lngCount)
+                otkContactItem.Delete()
             Next
-            otkApp1 = Nothing
+            otkApp = Nothing
         Catch ex As Exception
 
         End Try
         Try
             Dim otkApp As New Microsoft.Office.Interop.Outlook.Application
             Dim otkNameSpace As Microsoft.Office.Interop.Outlook.NameSpace = otkApp.GetNamespace("MAPI")
-            Dim otkOutFolder As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderInbox)
+            Dim otkFolderInbox As Microsoft.Office.Interop.Outlook.MAPIFolder = otkNameSpace.GetDefaultFolder(Microsoft.Office.Interop.Outlook.OlDefaultFolders.olFolderInbox)
             ' Folders is 1-based. The loop stops after one delete because removing a folder
             ' changes Count and the indices of the rest.
-            For i001 = 1 To otkOutFolder.Folders.Count
-                If otkOutFolder.Folders(i001).Name.Trim() = "icdl" Then
-                    otkOutFolder.Folders(i001).Delete()
+            For i = 1 To otkFolderInbox.Folders.Count
+                If otkFolderInbox.Folders(i).Name.Trim() = "icdl" Then
+                    otkFolderInbox.Folders(i).Delete()
                     Exit For
                 End If
 

@@ -221,7 +221,7 @@ Partial Public Class Frmaz_amali
 
     ''' <summary>Whether a draft meets the test; it is then deleted, as the harness does, so it answers once.</summary>
     Private Function draft(test As Func(Of Outlook.MailItem, Boolean)) As Boolean
-        For Each item In otkInboxFolder.Items
+        For Each item In otkDraftsFolder.Items
             If TypeOf item Is Outlook.MailItem AndAlso test(item) Then
                 item.Delete()
                 Return True
