@@ -57,14 +57,14 @@ Partial Public Class Frmaz_amali
 
     End Sub
     Private Sub close_allreport()
-        For Each frm In acc.CurrentProject.AllReports
-            acc.DoCmd.Close(Access.AcObjectType.acReport, frm.Name, Access.AcCloseSave.acSaveYes)
-        Next frm
+        For Each rep In acc.CurrentProject.AllReports
+            acc.DoCmd.Close(Access.AcObjectType.acReport, rep.Name, Access.AcCloseSave.acSaveYes)
+        Next rep
 
     End Sub
 
     Public Function FindMyText(ByVal text As String) As Boolean
-        Dim Num As Integer = 0
+        Dim index As Integer = 0
 
         If Not text.Length > 0 Then _
            Return False
@@ -72,9 +72,9 @@ Partial Public Class Frmaz_amali
         FindMyText = False
 
         ' Find/Scroll/Select to the first occurance of "text"
-        Num = RichTextBox1.Find(text)
+        index = RichTextBox1.Find(text)
 
-        If Not Num < 0 Then _
+        If Not index < 0 Then _
            FindMyText = True
 
     End Function
@@ -431,10 +431,10 @@ Partial Public Class Frmaz_amali
                 acc.Visible = True
                 preparation_question()
             Case "internet0"
-                Dim oApp_word As Microsoft.Office.Interop.Outlook.Application
-                oApp_word = New Microsoft.Office.Interop.Outlook.Application
-                strEVersion = Mid(oApp_word.Version, 1, Len(oApp_word.Version) - 7)
-                oApp_word = Nothing
+                Dim oApp_outlook As Microsoft.Office.Interop.Outlook.Application
+                oApp_outlook = New Microsoft.Office.Interop.Outlook.Application
+                strEVersion = Mid(oApp_outlook.Version, 1, Len(oApp_outlook.Version) - 7)
+                oApp_outlook = Nothing
         End Select
 
 
