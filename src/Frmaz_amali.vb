@@ -318,8 +318,8 @@ Partial Public Class Frmaz_amali
             sec = 59
             Timer1.Enabled = True
             Label11.Text = "0%"
-            Dim total_h As Long = Convert.ToInt32(Txttime_test.Text) * 60000
-            TextBox1.Text = total_h
+            Dim total_time_mili_seconds As Long = Convert.ToInt32(Txttime_test.Text) * 60000
+            TextBox1.Text = total_time_mili_seconds
             Timer2.Enabled = True
 
             Pg1.Maximum = Val(TextBox1.Text)
