@@ -299,7 +299,7 @@ Partial Public Class Frmaz_amali
             ' The form is disposed only after all inserts have succeeded.
             Me.Dispose()
         Catch ex As Exception
-            MsgBox("No" + ex.Message.ToString)
+            MsgBox("No" + ex.Message)
         End Try
     End Sub
     ''' <summary>
