@@ -81,7 +81,7 @@ Public Class Azmoonfrm
         Try
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "POST"
-            Dim postData As String = "id_skill=" & id_skill & "&Num_questions=" & Num_questions & ""
+            Dim postData As String = "id_skill=" & id_skill & "&Num_questions=" & Num_questions
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
             request.ContentType = "application/x-www-form-urlencoded"
             request.ContentLength = byteArray.Length
@@ -138,7 +138,7 @@ Public Class Azmoonfrm
             t += 1000
 
             Pg1.Value += 1000
-            Label11.Text = Int(Pg1.Value * 100 / Val(Txtms.Text)).ToString & "%".ToString
+            Label11.Text = Int(Pg1.Value * 100 / Val(Txtms.Text)).ToString & "%"
         End If
 
     End Sub
@@ -181,7 +181,7 @@ Public Class Azmoonfrm
 
 
     Private Sub Butnextans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butnextans.Click
-        If Val(Txtquestion_number.Text) < Val(Grid_Question.RowCount - 1) Then
+        If Val(Txtquestion_number.Text) < Grid_Question.RowCount - 1 Then
             Txtquestion_number.Text = Val(Txtquestion_number.Text) + 1
 
             TxtQuestion.Text = Grid_Question.Rows(Val(Txtquestion_number.Text)).Cells(1).Value
@@ -293,7 +293,7 @@ Public Class Azmoonfrm
 
 
     Private Sub Btnnext_all_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnnext_all.Click
-        If Val(Txtquestion_number.Text) < Val(Grid_Question.RowCount - 1) Then
+        If Val(Txtquestion_number.Text) < Grid_Question.RowCount - 1 Then
             Txtquestion_number.Text = Val(Txtquestion_number.Text) + 1
 
             TxtQuestion.Text = Grid_Question.Rows(Val(Txtquestion_number.Text)).Cells(1).Value

@@ -13,7 +13,7 @@ Public Class FrmStudent_Test_Record
     Function Student_Test_Record(url As String, test_center_id As Integer, id_student As Integer)
         Dim ws As WebRequest = WebRequest.Create(url)
         ws.Method = "POST"
-        Dim postData As String = "test_center_id=" & test_center_id & "&id_student=" & id_student & ""
+        Dim postData As String = "test_center_id=" & test_center_id & "&id_student=" & id_student
         Dim byteArray() As Byte = System.Text.Encoding.UTF8.GetBytes(postData)
         ws.ContentType = "application/x-www-form-urlencoded"
         ws.ContentLength = byteArray.Length

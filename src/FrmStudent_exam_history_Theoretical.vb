@@ -27,7 +27,7 @@ Public Class FrmStudent_exam_history_Theoretical
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "POST"
             Dim str As String
-            str = "Id_Exam_Pretest=" & Id_Exam_Pretest & ""
+            str = "Id_Exam_Pretest=" & Id_Exam_Pretest
             Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(str)
             request.ContentType = "application/x-www-form-urlencoded"
             request.ContentLength = byteArray.Length

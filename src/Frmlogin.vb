@@ -77,7 +77,7 @@ Public Class Frmlogin
         Try
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "POST"
-            Dim postData As String = "National_Code=" + Uri.EscapeDataString(Txtusername.Text) + "&Password=" + Uri.EscapeDataString(Txtpassword.Text) + ""
+            Dim postData As String = "National_Code=" + Uri.EscapeDataString(Txtusername.Text) + "&Password=" + Uri.EscapeDataString(Txtpassword.Text)
 
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
             request.ContentType = "application/x-www-form-urlencoded"
@@ -113,7 +113,7 @@ Public Class Frmlogin
     Sub Login2()
         Dim request As WebRequest = WebRequest.Create("http://203.0.113.10:3002/login/")
         request.Method = "POST"
-        Dim postData As String = "nationalCode=" + Txtusername.Text + "&password=" + Txtpassword.Text + ""
+        Dim postData As String = "nationalCode=" + Txtusername.Text + "&password=" + Txtpassword.Text
         MsgBox(postData)
         Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
         request.ContentType = "application/x-www-form-urlencoded"
@@ -135,7 +135,7 @@ Public Class Frmlogin
         Try
             Dim wc As New WebClient
             wc.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-            Dim PS As String = String.Format("")
+            Dim PS As String = ""
 
             Dim RawResponse As Byte() = wc.UploadData(AuthenticationPage, "POST", System.Text.Encoding.ASCII.GetBytes(PS))
             Dim Feedback As String = System.Text.Encoding.ASCII.GetString(RawResponse)
@@ -151,7 +151,7 @@ Public Class Frmlogin
     Private Sub Btnlogin_Click(sender As Object, e As EventArgs) Handles Btnlogin.Click
 
         If Chkremember.Checked Then
-            SaveSetting("Evremex", "setting", "rem_pass1", CStr(1))
+            SaveSetting("Evremex", "setting", "rem_pass1", "1")
             SaveSetting("Evremex", "setting", "username1", Txtusername.Text)
             SaveSetting("Evremex", "setting", "password1", Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(Encoding.UTF8.GetBytes(Txtpassword.Text), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser)))
         Else

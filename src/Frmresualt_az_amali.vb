@@ -52,10 +52,10 @@ Public Class Frmresualt_az_amali
         Request = System.Net.WebRequest.Create(url)
 
         Request.Method = "POST"
-        Request.Headers.Add("authorization:" + userToken & "")
+        Request.Headers.Add("authorization:" + userToken)
 
         Dim Data As String
-        Data = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & Uri.EscapeDataString(score) & "&ExamStartToken=" & Uri.EscapeDataString(ExamStartToken) & ""
+        Data = "ExamID=" & ExamID & "&IdFactor=" & IdFactor & "&score=" & Uri.EscapeDataString(score) & "&ExamStartToken=" & Uri.EscapeDataString(ExamStartToken)
 
         Dim bytedata() As Byte = System.Text.Encoding.UTF8.GetBytes(Data)
         Request.ContentType = "application/x-www-form-urlencoded"
