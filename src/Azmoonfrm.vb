@@ -115,11 +115,7 @@ Public Class Azmoonfrm
             sec = 59
             Timer1.Enabled = True
             Label11.Text = "0" & "%"
-            Dim num As Integer = 0
-            num = Convert.ToInt32(Txttime_test.Text)
-            Dim num1 As Long = 0
-            num1 = num * 60000
-            Txtms.Text = num1
+            Txtms.Text = Convert.ToInt32(Txttime_test.Text) * 60000
             Timer2.Enabled = True
             Pg1.Maximum = Val(Txtms.Text)
         Catch ex As Exception
@@ -397,10 +393,7 @@ Public Class Azmoonfrm
             End If
         Next i
 
-        Dim The_score As Double = 0
-        The_score = (100 / Val(Txtall_question.Text))
-
-        TxtScore.Text = The_score * num_right_ans
+        TxtScore.Text = (100 / Val(Txtall_question.Text)) * num_right_ans
 
 
     End Sub
@@ -413,9 +406,7 @@ Public Class Azmoonfrm
 
             Check_answer_questions()
 
-            Dim test_center_score As Double
-            test_center_score = Convert.ToDouble(TxtScore.Text)
-            Frmresualt_az_amali.Txtnomreh.Text = Math.Round(test_center_score, 2)
+            Frmresualt_az_amali.Txtnomreh.Text = Math.Round(Convert.ToDouble(TxtScore.Text), 2)
             Frmresualt_az_amali.Txtid_test.Text = Txtid_test.Text
             Timer3.Enabled = True
             frmStatus.ShowDialog("لطفاً اندکی صبر نمایید...")
