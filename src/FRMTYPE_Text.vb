@@ -70,9 +70,9 @@ Public Class Frmtype_text
     End Sub
 
     Private Sub Frmtype_text_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        Btnstart_test.Font = CustomFont.GetInstance(12, Font.Style.Bold)
-        Label1.Font = CustomFont.GetInstance(12, Font.Style.Bold)
-        Label2.Font = CustomFont.GetInstance(12, Font.Style.Bold)
-        Label3.Font = CustomFont.GetInstance(12, Font.Style.Bold)
+        Btnstart_test.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Label1.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Label2.Font = CustomFont.GetInstance(12, FontStyle.Bold)
+        Label3.Font = CustomFont.GetInstance(12, FontStyle.Bold)
     End Sub
 End Class

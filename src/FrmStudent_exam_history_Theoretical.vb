@@ -156,7 +156,7 @@ Public Class FrmStudent_exam_history_Theoretical
                         .Range("A1:H1").MergeCells = True
                         .Range("A1").Value = skills & type_test & "-" & name & "-" & Txtdate_test.Text  'اسم گزارش
                         .Range("A1").HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
-                        .Range("A1").VerticalAlignment = Excel.XlHAlign.xlHAlignCenter
+                        .Range("A1").VerticalAlignment = Excel.XlVAlign.xlVAlignCenter
                         .Range("A1").Interior.Color = ColorTranslator.ToOle(System.Drawing.Color.LightGray)
                         .Range("A1").Font.Bold = True
                         'Headers export
