@@ -400,9 +400,8 @@ Public Class Azmoonfrm
     Private Sub BtnEnd_test_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEnd_test.Click
 
 
-        Dim num As String
-        num = MessageBox.Show("آیا مطمئن به خروج و پایان آزمون هستید؟", "خروج", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If num = vbYes Then
+        Dim answer As DialogResult = MessageBox.Show("آیا مطمئن به خروج و پایان آزمون هستید؟", "خروج", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If answer = DialogResult.Yes Then
 
             Check_answer_questions()
 
