@@ -356,14 +356,14 @@ Public Class Azmoonfrm
 
     Private Sub Btnlast_all_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btnlast_all.Click
 
-        Dim num As Integer = Grid_Question.RowCount - 1
-        TxtQuestion.Text = Grid_Question.Rows(num).Cells(1).Value
-        op1.Text = Grid_Question.Rows(num).Cells(2).Value
-        op2.Text = Grid_Question.Rows(num).Cells(3).Value
-        op3.Text = Grid_Question.Rows(num).Cells(4).Value
-        op4.Text = Grid_Question.Rows(num).Cells(5).Value
-        Txtquestion_number.Text = num
-        Txtnum_question.Text = num + 1
+        Dim last_row As Integer = Grid_Question.RowCount - 1
+        TxtQuestion.Text = Grid_Question.Rows(last_row).Cells(1).Value
+        op1.Text = Grid_Question.Rows(last_row).Cells(2).Value
+        op2.Text = Grid_Question.Rows(last_row).Cells(3).Value
+        op3.Text = Grid_Question.Rows(last_row).Cells(4).Value
+        op4.Text = Grid_Question.Rows(last_row).Cells(5).Value
+        Txtquestion_number.Text = last_row
+        Txtnum_question.Text = last_row + 1
 
         op1.Checked = False
         op2.Checked = False

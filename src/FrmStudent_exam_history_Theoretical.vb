@@ -26,9 +26,9 @@ Public Class FrmStudent_exam_history_Theoretical
             'Start reading a Json File
             Dim request As WebRequest = WebRequest.Create(url)
             request.Method = "POST"
-            Dim str As String
-            str = "Id_Exam_Pretest=" & Id_Exam_Pretest
-            Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(str)
+            Dim postData As String
+            postData = "Id_Exam_Pretest=" & Id_Exam_Pretest
+            Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(postData)
             request.ContentType = "application/x-www-form-urlencoded"
             request.ContentLength = byteArray.Length
             Dim dataStream As Stream = request.GetRequestStream()
@@ -186,8 +186,8 @@ Public Class FrmStudent_exam_history_Theoretical
                     ' visible Excel window.
                     Me.Dispose()
 
-                Catch Error_Renamed As System.Exception
-                    MessageBox.Show("متاسفانه خطایی رخ داده" + Error_Renamed.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Catch ex As System.Exception
+                    MessageBox.Show("متاسفانه خطایی رخ داده" + ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     objApp_Excel.Quit()
                 Finally
                     'Restoring the cursor and releasing the objects

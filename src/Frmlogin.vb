@@ -135,9 +135,9 @@ Public Class Frmlogin
         Try
             Dim wc As New WebClient
             wc.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
-            Dim PS As String = ""
+            Dim postData As String = ""
 
-            Dim RawResponse As Byte() = wc.UploadData(AuthenticationPage, "POST", System.Text.Encoding.ASCII.GetBytes(PS))
+            Dim RawResponse As Byte() = wc.UploadData(AuthenticationPage, "POST", System.Text.Encoding.ASCII.GetBytes(postData))
             Dim Feedback As String = System.Text.Encoding.ASCII.GetString(RawResponse)
             If Feedback.Contains("1") Then
                 Return True

@@ -12,20 +12,20 @@ Public Class Frmresualt_az_amali
         btnexit.Font = CustomFont.GetInstance(12, FontStyle.Bold)
         LblAccepted_rejected_status.Font = CustomFont.GetInstance(12, FontStyle.Bold)
 
-        Dim acctepted_rejected As String = ""
+        Dim accepted_rejected As String = ""
         If Val(Txtnomreh.Text) >= GlobalVariables.passing_mark Then
             LblAccepted_rejected_status.Text = "تبریک ! شما در آزمون قبول شدید" & vbCrLf &
                                                " نمره شما :" & Txtnomreh.Text
             LblAccepted_rejected_status.ForeColor = Color.Green
-            acctepted_rejected = "قبول شده اید"
+            accepted_rejected = "قبول شده اید"
         Else
             LblAccepted_rejected_status.Text = "متاسفم ! شما در آزمون رد شدید" & vbCrLf &
                                                " نمره شما :" & Txtnomreh.Text
             LblAccepted_rejected_status.ForeColor = Color.Red
-            acctepted_rejected = "رد شده اید"
+            accepted_rejected = "رد شده اید"
         End If
 
-        Call Record_test_result("http://exam-results.example/Test_centers/Save_score.php", CInt(Val(Txtid_test.Text)), Txtnomreh.Text, acctepted_rejected)
+        Call Record_test_result("http://exam-results.example/Test_centers/Save_score.php", CInt(Val(Txtid_test.Text)), Txtnomreh.Text, accepted_rejected)
     End Sub
     Function Record_test_result(url As String, id_test As Integer, Score As String, status As String) As Object
         Try
@@ -72,7 +72,7 @@ Public Class Frmresualt_az_amali
         Response.Close()
 
         Dim result As Dictionary(Of String, Object) = JsonConvert.DeserializeObject(Of Dictionary(Of String, Object))(rJson)
-        Dim num_login As Integer = CInt(result("status"))
+        Dim status As Integer = CInt(result("status"))
         Lblmessage.Text = CStr(result("message"))
     End Function
 
