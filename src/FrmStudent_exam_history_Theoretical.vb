@@ -17,10 +17,10 @@ Public Class FrmStudent_exam_history_Theoretical
 
         ' Txtid_test is hidden and must be filled before the form loads; an empty box makes Val
         ' return 0.
-        Student_Test_Record("https://exams.example/Test_centers/student/GetTheoretical_questions_Pretest_review.php", Val(Txtid_test.Text))
+        Get_pretest_review("https://exams.example/Test_centers/student/GetTheoretical_questions_Pretest_review.php", Val(Txtid_test.Text))
     End Sub
 
-    Public Function Student_Test_Record(ByVal url As String, ByVal Id_Exam_Pretest As Integer)
+    Public Function Get_pretest_review(ByVal url As String, ByVal Id_Exam_Pretest As Integer)
         Try
 
             'Start reading a Json File
