@@ -114,7 +114,7 @@ Public Class Azmoonfrm
             minute = Val(Txttime_test.Text) - 1
             sec = 59
             Timer1.Enabled = True
-            Label11.Text = "0" & "%"
+            Label11.Text = "0%"
             Txtms.Text = Convert.ToInt32(Txttime_test.Text) * 60000
             Timer2.Enabled = True
             Pg1.Maximum = Val(Txtms.Text)
