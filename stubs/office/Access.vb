@@ -16,6 +16,7 @@ Namespace Microsoft.Office.Interop.Access
     Public Enum AcCloseSave
         acSavePrompt = 0
         acSaveYes = 1
+        acSaveNo = 2
     End Enum
 
     Public Enum AcObjectType
@@ -54,7 +55,10 @@ Namespace Microsoft.Office.Interop.Access
 
     Public Enum AcControlType
         acLabel = 100
+        acImage = 103
+        acCommandButton = 104
         acTextBox = 109
+        acComboBox = 111
     End Enum
 
     ''' <summary>
@@ -173,10 +177,10 @@ Namespace Microsoft.Office.Interop.Access
             Me.App = app
         End Sub
 
-        ''' <summary>Closes an open form or report, saving it unless Save is 2 (acSaveNo). Tables are not held open here.</summary>
+        ''' <summary>Closes an open form or report, saving it unless Save is acSaveNo. Tables are not held open here.</summary>
         Public Sub Close(ObjectType As AcObjectType, ObjectName As String, Optional Save As AcCloseSave = AcCloseSave.acSavePrompt)
-            If ObjectType = AcObjectType.acForm Then Shut(App.Forms.L, App.Db.Forms, ObjectName, Save <> 2)
-            If ObjectType = AcObjectType.acReport Then Shut(App.Reports.L, App.Db.Reports, ObjectName, Save <> 2)
+            If ObjectType = AcObjectType.acForm Then Shut(App.Forms.L, App.Db.Forms, ObjectName, Save <> AcCloseSave.acSaveNo)
+            If ObjectType = AcObjectType.acReport Then Shut(App.Reports.L, App.Db.Reports, ObjectName, Save <> AcCloseSave.acSaveNo)
         End Sub
 
         Private Shared Sub Shut(Of T As FormOrReport)(open As List(Of T), saved As List(Of T), name As String, save As Boolean)
@@ -315,12 +319,12 @@ Namespace Microsoft.Office.Interop.Access
         ''' <summary>A new control, named by its kind and the count of controls made on this object: Text0, Label1...</summary>
         Friend Function AddControl(type As AcControlType, section As AcSection, column As Object, left As Object, top As Object, width As Object, height As Object) As Control
             Dim c As Control, kind As String
-            Select Case CInt(type)
-                Case 100 : c = New Label : kind = "Label"
-                Case 109 : c = New TextBox : kind = "Text"
-                Case 103 : c = New Control : kind = "Image"
-                Case 104 : c = New Control : kind = "Command"
-                Case 111 : c = New Control : kind = "Combo"
+            Select Case type
+                Case AcControlType.acLabel : c = New Label : kind = "Label"
+                Case AcControlType.acTextBox : c = New TextBox : kind = "Text"
+                Case AcControlType.acImage : c = New Control : kind = "Image"
+                Case AcControlType.acCommandButton : c = New Control : kind = "Command"
+                Case AcControlType.acComboBox : c = New Control : kind = "Combo"
                 Case Else : c = New Control : kind = "Control"
             End Select
             With c.Properties

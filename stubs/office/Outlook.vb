@@ -8,6 +8,7 @@ Namespace Microsoft.Office.Interop.Outlook
     End Enum
 
     Public Enum OlImportance
+        olImportanceNormal = 1
         olImportanceHigh = 2
     End Enum
 
@@ -111,8 +112,7 @@ Namespace Microsoft.Office.Interop.Outlook
         Public Property BCC As String = ""
         Public Property Subject As String = ""
         Public Property Body As String = ""
-        ' 1: normal importance.
-        Public Property Importance As OlImportance = CType(1, OlImportance)
+        Public Property Importance As OlImportance = OlImportance.olImportanceNormal
         Public ReadOnly Property Attachments As New Attachments
 
         Friend Sub New(owner As Items)
