@@ -140,7 +140,7 @@ Partial Public Class test
                 rs.Close()
 
                 MsgBox(Sl)
-                If Sl = 4 Then
+                If Sl = DAO.DataTypeEnum.dbLong Then
                     id_num = True
                 End If
 
@@ -150,7 +150,7 @@ Partial Public Class test
                     Sl = rs.Fields(Invoice_number).Type
                     rs.Close()
                     MsgBox(Sl)
-                    If Sl = 4 Then
+                    If Sl = DAO.DataTypeEnum.dbLong Then
                         Invoice_number_num = True
                     End If
                 End If
@@ -161,7 +161,7 @@ Partial Public Class test
                     Sl = rs.Fields(Customer).Type
                     rs.Close()
                     MsgBox(Sl)
-                    If Sl = 10 Then
+                    If Sl = DAO.DataTypeEnum.dbText Then
                         Customer_num = True
                     End If
                 End If
@@ -172,7 +172,7 @@ Partial Public Class test
                     Sl = rs.Fields(Sum_invoices).Type
                     rs.Close()
                     MsgBox(Sl)
-                    If Sl = 5 Then
+                    If Sl = DAO.DataTypeEnum.dbCurrency Then
                         Sum_invoices_num = True
                     End If
                 End If

@@ -59,13 +59,12 @@ Partial Public Class test
                 End If
             Next
             ' Str_Result is a String, so the DAO Type number becomes text and is turned back into
-            ' a number for the comparison. Expected codes are 4 for id and Invoice_number, 10 for
-            ' Customer and 5 for Sum_invoices.
+            ' a number for the comparison.
             If blID = True Then
                 strSql = "SELECT [" & ColumnName1.Trim & "] FROM [" & Tablename & "];"
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName1).Type
-                If Str_Result = 4 Then rsid = True
+                If Str_Result = DAO.DataTypeEnum.dbLong Then rsid = True
             End If
 
             If blInvoice_number = True Then
@@ -73,7 +72,7 @@ Partial Public Class test
                 If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName2).Type
-                If Str_Result = 4 Then rsInvoice_number = True
+                If Str_Result = DAO.DataTypeEnum.dbLong Then rsInvoice_number = True
             End If
 
             If blcustomer = True Then
@@ -81,7 +80,7 @@ Partial Public Class test
                 If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName3).Type
-                If Str_Result = 10 Then rseCustomer = True
+                If Str_Result = DAO.DataTypeEnum.dbText Then rseCustomer = True
             End If
 
             If blSum_invoices = True Then
@@ -89,7 +88,7 @@ Partial Public Class test
                 If rsAccess IsNot Nothing Then rsAccess.Close()
                 rsAccess = db.OpenRecordset(strSql)
                 Str_Result = rsAccess.Fields.Item(ColumnName4).Type
-                If Str_Result = 5 Then rsSum_invoices = True
+                If Str_Result = DAO.DataTypeEnum.dbCurrency Then rsSum_invoices = True
             End If
             If rsAccess IsNot Nothing Then rsAccess.Close()
             rsAccess = Nothing

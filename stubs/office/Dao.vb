@@ -4,7 +4,10 @@ Imports System.Text.RegularExpressions
 Namespace Microsoft.Office.Interop.Access.Dao
 
     Public Enum DataTypeEnum
+        dbLong = 4
+        dbCurrency = 5
         dbDate = 8
+        dbText = 10
     End Enum
 
     ''' <summary>
