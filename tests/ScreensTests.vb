@@ -461,8 +461,8 @@ Public Class ScreensTests
                    Assert.Equal(faults + 1, falsequ_a)
                    Dim db = New Access.Dao.DBEngine().OpenDatabase(database_path)
                    Dim student = db.CreateTableDef("Tblstudent")
-                   student.Fields.Append(student.CreateField("FirstName", 10, 20))
-                   student.Fields.Append(student.CreateField("LastName", 10, 50))
+                   student.Fields.Append(student.CreateField("FirstName", Access.Dao.DataTypeEnum.dbText, 20))
+                   student.Fields.Append(student.CreateField("LastName", Access.Dao.DataTypeEnum.dbText, 50))
                    db.TableDefs.Append(student)
                    t.Button26.PerformClick()
                End Sub).
@@ -473,7 +473,7 @@ Public Class ScreensTests
                    ' Button25: Tbl_order with none of its four columns gives no.
                    Dim db = New Access.Dao.DBEngine().OpenDatabase(database_path)
                    Dim order = db.CreateTableDef("Tbl_order")
-                   order.Fields.Append(order.CreateField("Total", 5))
+                   order.Fields.Append(order.CreateField("Total", Access.Dao.DataTypeEnum.dbCurrency))
                    db.TableDefs.Append(order)
                    t.Button25.PerformClick()
                End Sub).
@@ -571,7 +571,7 @@ Public Class ScreensTests
                    f.Button1.PerformClick()
                    Dim db As Access.Dao.Database = Field(f, "db"), acc As Access.Application = Field(f, "acc")
                    Dim table = db.CreateTableDef("Tblstudent")
-                   table.Fields.Append(table.CreateField("birthday", 8))
+                   table.Fields.Append(table.CreateField("birthday", Access.Dao.DataTypeEnum.dbDate))
                    db.TableDefs.Append(table)
                    acc.CreateForm()
                    acc.CreateControl("Form1", Access.AcControlType.acTextBox).Properties("Visible").Value = False

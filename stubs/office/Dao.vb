@@ -128,7 +128,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
             End Set
         End Property
 
-        ''' <summary>Type is DAO's number: 4 Long, 5 Currency, 8 Date, 10 Text.</summary>
+        ''' <summary>Type is DAO's number, a DataTypeEnum value.</summary>
         Public Function CreateField(Name As String, Type As Short, Optional Size As Integer = 0) As Field
             Return New Field(Name, Type, Size)
         End Function
